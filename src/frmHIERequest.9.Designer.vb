@@ -1,0 +1,53 @@
+Partial Class frmHIERequest
+    Inherits DevComponents.DotNetBar.OfficeForm
+
+    Friend WithEvents LabelX15 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbOverDrinking As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX14 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbAlcoholConsumption As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX13 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbFrequency As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents LabelX12 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents cmbSmokingStatus As DevComponents.DotNetBar.Controls.ComboBoxEx
+    Friend WithEvents sprVitalSign As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprVitalSign_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprImmunization As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprImmunization_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents GroupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents LabelX22 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents dtpYmd As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents LabelX21 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtAddress As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX20 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtSuname As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX19 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtLastNumber As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX18 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtSex As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX17 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtTel As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents LabelX16 As DevComponents.DotNetBar.LabelX
+    Friend WithEvents txtChart As DevComponents.DotNetBar.Controls.TextBoxX
+    Friend WithEvents sprAttachFile As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprAttachFile_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents sprHospital_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents FileSystemWatcher1 As System.IO.FileSystemWatcher
+    Friend WithEvents lblTitle As DevComponents.DotNetBar.LabelX
+    Friend WithEvents pnlRight02A As DevComponents.DotNetBar.PanelEx
+    Friend WithEvents grpReading As System.Windows.Forms.GroupBox
+    Friend WithEvents sprReading As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents sprReading_Sheet1 As FarPoint.Win.Spread.SheetView
+    Friend WithEvents OpenDlg As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents CMS As System.Windows.Forms.ContextMenuStrip
+    Friend WithEvents 전체이동ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents 선택이동ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents 모든내역이동ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tdbRvDate As DevComponents.Editors.DateTimeAdv.DateTimeInput
+    Friend WithEvents lblRvDate As DevComponents.DotNetBar.LabelX
+    Friend WithEvents btnNotice As DevComponents.DotNetBar.ButtonX
+    Public WithEvents sprHospital As FarPoint.Win.Spread.FpSpread
+    Friend WithEvents chk상종구조전환사업 As DevComponents.DotNetBar.Controls.CheckBoxX
+    Public Property _frmHIENotice As frmHIENotice
+End Class
