@@ -1,0 +1,3 @@
+' placeholder until the stand-in is written
+Namespace PlaceholderDotNetBar
+End Namespace
