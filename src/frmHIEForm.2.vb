@@ -1,5 +1,5 @@
-Imports cspModComSpread
-Imports cspModCommon
+Imports pelnodexModComSpread
+Imports pelnodexModCommon
 
 Partial Public Class frmHIEForm
     Inherits System.Windows.Forms.Form
@@ -358,7 +358,7 @@ Partial Public Class frmHIEForm
     Private Sub signPadSetup()
         ' The sign-pad DLL is loaded by name at click time, so it is only needed when this button
         ' is used.
-        Call DllReflection("cspEMRAuth.dll", "clsEMRAuth").EMRSignPadSetup(APPPATH)
+        Call DllReflection("pelnodexEMRAuth.dll", "clsEMRAuth").EMRSignPadSetup(APPPATH)
     End Sub
 
     Private Sub phoneSetting()

@@ -1,6 +1,6 @@
 Imports cspCalculateStructure
-Imports cspModCommon
-Imports cspModComSpread
+Imports pelnodexModCommon
+Imports pelnodexModComSpread
 Imports DevComponents.DotNetBar
 Imports System.IO
 Imports System.Windows.Forms
@@ -123,7 +123,7 @@ Partial Public Class frmHIEManagement
 
         If Trim(chart) <> "" Then
             ' Only the first eight characters of the search result are used as the chart number.
-            Call injukLoading(Left(chart, 8))
+            Call injukLoading(Strings.Left(chart, 8))
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Partial Public Class frmHIEManagement
 
         ' The room code is read from the first two characters of the combo text. Val below 1
         ' rejects an empty or non-numeric entry.
-        Dim jin1 As String = Left(cmbJinchal.Text, 2)
+        Dim jin1 As String = Strings.Left(cmbJinchal.Text, 2)
         Dim jin2 As String
 
         If Val(jin1) < 1 Then
@@ -292,7 +292,7 @@ Partial Public Class frmHIEManagement
             Exit Sub
         End If
 
-        If Trim(Left(cmbClassCode.Text, 7)) = "C004" Then
+        If Trim(Strings.Left(cmbClassCode.Text, 7)) = "C004" Then
             txtERReason.Visible = True
             txtERReason.Focus()
         End If
@@ -341,7 +341,7 @@ Partial Public Class frmHIEManagement
 
                 ' Document codes are seven characters long, such as "57133-1". Shorter codes like
                 ' "C001" are followed by padding that Trim removes.
-                classCode = Left(cmbClassCode.Text, 7)
+                classCode = Strings.Left(cmbClassCode.Text, 7)
 
                 Select Case Trim(classCode)
                     ' Only these document codes are sent as a filter. Anything else, including the
@@ -377,7 +377,7 @@ Partial Public Class frmHIEManagement
 
                 ' Emergency reason codes are padded in the combo text, so the trim leaves just the
                 ' code.
-                classCode = Trim(Left(cmbClassCode.Text, 7))
+                classCode = Trim(Strings.Left(cmbClassCode.Text, 7))
                 sprList(tabHie.SelectedTabIndex).Sheets(0).RowCount = 0
 
                 KEYCODESTR = ""

@@ -592,7 +592,7 @@ Partial Public Class frmHIEManagement
     End Sub
 
     ''' <summary>
-    ''' Any open instance named _frmHIEReserveDate is closed first so only one date dialog exists.
+    ''' Any open instance named frmHIEReserveDate is closed first so only one date dialog exists.
     ''' The value is read after the modal dialog closes.
     ''' </summary>
     Private Function reserveDateSelect() As String
@@ -600,7 +600,7 @@ Partial Public Class frmHIEManagement
         Dim myfrm As frmHIEReserveDate
 
         '예약일자를 선택하여 주십시오
-        frm = Application.OpenForms("_frmHIEReserveDate")
+        frm = Application.OpenForms("frmHIEReserveDate")
         If frm IsNot Nothing Then
             frm.Close()
             frm.Dispose()

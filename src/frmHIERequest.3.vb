@@ -4,7 +4,7 @@ Imports FarPoint.Win.Spread.CellType
 Imports FarPoint.Win
 Imports System.Runtime.InteropServices
 Imports DevComponents.DotNetBar
-Imports cspModCommon
+Imports pelnodexModCommon
 
 Partial Public Class frmHIERequest
     Inherits DevComponents.DotNetBar.OfficeForm

@@ -1,5 +1,5 @@
 Imports garbeRix.modHIEStructure
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports ezHIE.GLOBAL.Model.CDA.CUS
 Imports ezHIE.GLOBAL.Model.COM.CPX
 Imports FarPoint.Win.Spread.CellType

@@ -1,4 +1,4 @@
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Partial Public Class frmHIERequest
     Inherits DevComponents.DotNetBar.OfficeForm
 

@@ -1,7 +1,7 @@
 Imports System.Runtime.InteropServices
 Imports System.Security.Cryptography
 Imports System.Windows.Forms.VisualStyles.VisualStyleElement
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports DevComponents.DotNetBar
 Imports DevComponents.DotNetBar.Charting.Markup
 Imports ezHIE.GLOBAL.Model.CDA.CUS

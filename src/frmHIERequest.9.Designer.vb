@@ -49,5 +49,4 @@ Partial Class frmHIERequest
     Friend WithEvents btnNotice As DevComponents.DotNetBar.ButtonX
     Public WithEvents sprHospital As FarPoint.Win.Spread.FpSpread
     Friend WithEvents chk상종구조전환사업 As DevComponents.DotNetBar.Controls.CheckBoxX
-    Public Property _frmHIENotice As frmHIENotice
 End Class

@@ -265,9 +265,9 @@ Partial Public Class frmHIERequest
             Exit Sub
         End If
 
-        ' Any open form named "_frmHIENotice" is closed and disposed so only one notice window
+        ' Any open form named "frmHIENotice" is closed and disposed so only one notice window
         ' stays open.
-        frmCheck = Application.OpenForms("_frmHIENotice")
+        frmCheck = Application.OpenForms("frmHIENotice")
         If frmCheck IsNot Nothing Then
             frmCheck.Close()
             frmCheck.Dispose()

@@ -1,4 +1,4 @@
-Imports cspModCommon.modCommon
+Imports pelnodexModCommon.modCommon
 Imports System.Drawing.Imaging
 Imports cspCalculateStructure.ModuleRtn
 

@@ -840,4 +840,90 @@ Module modHIEStructure
         nrR.hiraResultName = ""
     End Sub
 
+    '=======================================================================================================================================================================
+    Private Sub recordInsert(Table As String, Record As Object, autoField As String)
+        '=======================================================================================================================================================================
+        ' One column per field of the record, of the same name; the auto-numbered field is left to
+        ' the table. Values go in as parameters (Nothing as "").
+        Dim cols As New List(Of String)
+        Dim vals As New List(Of Object)
+        For Each f As System.Reflection.FieldInfo In Record.GetType().GetFields()
+            If f.Name <> autoField Then
+                cols.Add(f.Name)
+                vals.Add(If(f.GetValue(Record), ""))
+            End If
+        Next
+        Dim SQL As String = " INSERT INTO " & Table & " ( " & Join(cols.ToArray(), ", ") & " ) "
+        SQL = SQL & " VALUES ( " & Join(cols.Select(Function(c, i) "@p" & i).ToArray(), ", ") & " ) "
+        My_EXECUTE(myCon, SQL, WSREC.DBDir, vals.ToArray())
+    End Sub
+
+    '=======================================================================================================================================================================
+    Public Function tb_hie_fetch_Auto(mpi As String, accessionNumber As String, kosUid As String) As Long
+        '=======================================================================================================================================================================
+        '기존 PACS 내역 번호 (없으면 0)....
+        Dim A As DataTable = My_SELECT(myCon, " SELECT C_HIE_FETCH_NO FROM tb_hie_fetch WHERE C_MPI = @p0 AND C_ACCESSIONNUMBER = @p1 AND C_KOS_UID = @p2 ORDER BY C_HIE_FETCH_NO ASC LIMIT 1 ", WSREC.DBDir, mpi, accessionNumber, kosUid)
+        If A.Rows.Count = 0 Then Return 0
+        Return Val(A.Rows(0).Item("C_HIE_FETCH_NO") & "")
+    End Function
+
+    '=======================================================================================================================================================================
+    Public Sub hdnTableInsert(hdnR As HIE_FETCH_Record)
+        '=======================================================================================================================================================================
+        recordInsert("tb_hie_fetch", hdnR, "C_HIE_FETCH_NO")
+    End Sub
+
+    '=======================================================================================================================================================================
+    Public Function tb_hie_queue_Status(mpi As String, accessionNumber As String, kosUid As String) As String
+        '=======================================================================================================================================================================
+        '업로드 상태 (Y:완료, E:실패, 그외:대기)....
+        Dim A As DataTable = My_SELECT(myCon, " SELECT C_TR_YN FROM tb_hie_queue WHERE C_MPI = @p0 AND C_ACC_NUM = @p1 AND C_KOS_UID = @p2 ORDER BY C_HIE_QUEUE_NO DESC LIMIT 1 ", WSREC.DBDir, mpi, accessionNumber, kosUid)
+        If A.Rows.Count = 0 Then Return ""
+        Return Trim(A.Rows(0).Item("C_TR_YN") & "")
+    End Function
+
+    '=======================================================================================================================================================================
+    Public Sub hupTableInsert(hupR As HIE_QUEUE_Record)
+        '=======================================================================================================================================================================
+        recordInsert("tb_hie_queue", hupR, "C_HIE_QUEUE_NO")
+    End Sub
+
+    '=======================================================================================================================================================================
+    Public Function maxAccNumSeek(C_DATE As String) As String
+        '=======================================================================================================================================================================
+        '다운로드 ACC_NUM : 검사일자(yyyyMMdd) + 일련번호 5자리....
+        Dim Ymd As String = Strings.Left(System.Text.RegularExpressions.Regex.Replace(C_DATE & "", "\D", ""), 8)
+        If Len(Ymd) < 8 Then Ymd = Format(Now, "yyyyMMdd")
+        Dim A As DataTable = My_SELECT(myCon, " SELECT MAX(C_ACC_NUM) AS maxNum FROM tb_hie_fetch WHERE C_ACC_NUM LIKE @p0 ", WSREC.DBDir, Ymd & "%")
+        If A.Rows.Count = 0 Then Return Ymd & "00001"
+        Return Ymd & Format(Val(Mid(A.Rows(0).Item("maxNum") & "", 9)) + 1, "00000")
+    End Function
+
+    '=======================================================================================================================================================================
+    Public Function wjJuminSeek(Chart As String, Optional encType As String = "") As String
+        '=======================================================================================================================================================================
+        '주민번호 (복호화).... encType 이 없으면 환자의 wj_enctype
+        Dim A As DataTable = My_SELECT(myCon, " SELECT " & Decryptsql("wj_jumin", "wj_jumin") & ", wj_enctype FROM wj WHERE wj_chart = @p0 ", WSREC.DBDir, Chart)
+        If A.Rows.Count = 0 Then Return ""
+        If Trim(encType) = "" Then encType = Trim(A.Rows(0).Item("wj_enctype") & "")
+        Return DecryptValue(Trim(A.Rows(0).Item("wj_jumin") & ""), encType)
+    End Function
+
+    '=======================================================================================================================================================================
+    Public Sub hlTableInsert(hList As hieListRecord)
+        '=======================================================================================================================================================================
+        '문서 전송 내역....
+        If Trim(hList.inDate & "") = "" Then hList.inDate = ServerTimeSeek()
+        recordInsert("tb_hie_list", hList, "Auto")
+    End Sub
+
+    '=======================================================================================================================================================================
+    Public Function lastNumberSeek(documentType As String, Ymd As String, hosKiho As String, isTransition As Boolean) As String
+        '=======================================================================================================================================================================
+        '다음 문서번호 (문서종류, 일자별 4자리).... 요양기호는 이 데이터베이스의 기관 자신
+        Dim A As DataTable = My_SELECT(myCon, " SELECT MAX(Nubmer) AS maxNum FROM tb_hie_list WHERE documentType = @p0 AND Ymd = @p1 ", WSREC.DBDir, documentType, Ymd)
+        If A.Rows.Count = 0 Then Return "0001"
+        Return Format(Val(A.Rows(0).Item("maxNum") & "") + 1, "0000")
+    End Function
+
 End Module

@@ -1,3 +1,0 @@
-' placeholder until the stand-in is written
-Namespace PlaceholderezHIE
-End Namespace

@@ -1,0 +1,77 @@
+Imports System.IO
+Imports MySql.Data.MySqlClient
+Imports pelnodexModCommon.modCommon
+
+''' <summary>
+''' What every test starts from: the program's own settingLoad (settings, database, endpoints),
+''' a signed-in user, message boxes answered without showing, and an empty exchange folder.
+''' </summary>
+Public Module TestEnv
+    Private started As Boolean
+
+    Public Sub Ready()
+        If Not started Then
+            garbeRix.modHIEStart.settingLoad()
+            started = True
+        End If
+        USERNAME = "admin"
+        MsgAutoAnswer = DialogResult.OK
+        MsgLog.Clear()
+        Dim folder As String = Path.Combine(Path.GetTempPath(), "garbeRixExchange" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(folder)
+        ezHIE.GLOBAL.HIEUtil.ExchangeFolder = folder
+    End Sub
+
+    ''' <summary>Runs SQL of the test's own on the main database, with @p0, @p1... values.</summary>
+    Public Sub Exec(sql As String, ParamArray values() As Object)
+        Using cmd As New MySqlCommand(sql, myCon)
+            myCon.ChangeDatabase(WSREC.DBDir)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            cmd.ExecuteNonQuery()
+        End Using
+    End Sub
+
+    Public Function Scalar(sql As String, ParamArray values() As Object) As String
+        Using cmd As New MySqlCommand(sql, myCon)
+            myCon.ChangeDatabase(WSREC.DBDir)
+            For i As Integer = 0 To values.Length - 1
+                cmd.Parameters.AddWithValue("@p" & i, values(i))
+            Next
+            Return CStr(If(cmd.ExecuteScalar(), "")) & ""
+        End Using
+    End Function
+
+    ''' <summary>Calls a form's private member (a handler or routine) as the form itself would.</summary>
+    Public Function CallPrivate(target As Object, name As String, ParamArray args() As Object) As Object
+        Dim m = target.GetType().GetMethods(Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).
+            First(Function(x) x.Name = name AndAlso x.GetParameters().Length = args.Length)
+        Return m.Invoke(target, args)
+    End Function
+
+    ''' <summary>
+    ''' Runs an action while a timer closes any modal box the code opens with MsgBox/MessageBox,
+    ''' and returns the texts of the boxes closed.
+    ''' </summary>
+    Public Function CloseBoxesDuring(action As Action) As List(Of String)
+        Dim texts As New List(Of String)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form)().ToList()
+                                   If f.GetType().Name = "MessageBoxForm" Then
+                                       texts.Add(String.Join(" ", f.Controls.Cast(Of Control)().Select(Function(c) c.Text)) & " " & f.Text)
+                                       f.Close()
+                                   End If
+                               Next
+                           End Sub
+        t.Start()
+        Try
+            action()
+        Finally
+            t.Stop()
+            t.Dispose()
+        End Try
+        Return texts
+    End Function
+End Module
