@@ -302,7 +302,7 @@ Namespace FarPoint.Win.Spread
             End If
             If TypeOf t Is CT.ComboBoxCellType AndAlso Not grid(e.ColumnIndex, e.RowIndex).ReadOnly Then
                 grid.CurrentCell = grid(e.ColumnIndex, e.RowIndex)
-                If grid.BeginEdit(True) AndAlso editor IsNot Nothing Then editor.DroppedDown = True
+                If grid.BeginEdit(True) AndAlso editor IsNot Nothing AndAlso editor.Visible Then editor.DroppedDown = True
             End If
         End Sub
 
