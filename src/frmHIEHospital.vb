@@ -130,10 +130,10 @@ Public Class frmHIEHospital
                 Next
 
                 If cnt > 0 Then
-                    .SelectedIndex = cnt - 1
+                    .SelectedIndex = cnt
                 Else
                     If k > 0 Then
-                        .SelectedIndex = k - 1
+                        .SelectedIndex = k
                     Else
 
                         ' Neither OID was in the list, so the fixed entry is appended and shown as
@@ -290,6 +290,7 @@ Public Class frmHIEHospital
         If spreadCheck() Then
             Me.returnTrue = True
             ' The caller reads returnTrue and the seek fields after the form is disposed.
+            Me.Close()     ' Mono re-enables the owner of a modal dialog only when it is closed before it is disposed
             Me.Dispose()
         End If
 
@@ -419,6 +420,7 @@ nextI:
                 .Cells(1, .Columns("병원우편번호").Index).Value = sPost
             End With
 
+            Me.Close()     ' Mono re-enables the owner of a modal dialog only when it is closed before it is disposed
             Me.Dispose()
 
         End If

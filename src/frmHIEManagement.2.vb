@@ -266,6 +266,7 @@ Partial Public Class frmHIEManagement
                     ' The item text must match the "code name" form built by jinchalComboSet
                     ' exactly, or nothing gets selected. When PJINCHAL is set, the combo is then
                     ' locked to that room.
+                    jinchalComboSet(Format(dtpYmd.Value, "yyyyMMdd"))
                     cmbJinchal.SelectedItem = PJINCHAL & " " & jinchalnameSeek(PJINCHAL, Format(dtpYmd.Value, "yyyyMMdd"))
                     cmbJinchal.Enabled = False
                 End If

@@ -57,7 +57,7 @@ Partial Public Class frmHIERequest
                 Me.lblTitleX2.Location = New System.Drawing.Point(327, 14)
 
             Case "1.2.410.100110.40.2.1.2"              '진료회송서
-                documentClassCode = "11488-4"
+                documentClassCode = "18761-7"
                 Me.lblTitle.Text = "진료회송서"
                 Me.STI_Left05.Visible = False
                 Me.STI_RB01.Text = "회송사유"
@@ -81,7 +81,7 @@ Partial Public Class frmHIERequest
                 Me.lblTitleX2.Location = New System.Drawing.Point(327, 14)
 
             Case "1.2.410.100110.40.2.1.3"              '진료회신서
-                documentClassCode = "18761-7"
+                documentClassCode = "11488-4"
                 Me.lblTitle.Text = "진료회신서"
                 Me.STI_Left05.Visible = False
                 Me.STI_RB01.Visible = False

@@ -13,6 +13,7 @@ Public Class frmHIEReserveDate
     End Function
 
     Private Sub cmdExit_Click(sender As Object, e As EventArgs) Handles cmdExit.Click
+        Close()     ' Mono re-enables the owner of a modal dialog only when it is closed before it is disposed
         Dispose()
     End Sub
 

@@ -48,13 +48,16 @@ Public Class frmHIESignForm
             ' DrawToBitmap raises Paint, so the saved image holds the white background plus every
             ' stroke in DrawnLines.
             .DrawToBitmap(objBMP, New Rectangle(0, 0, .Width, .Height))
-            objBMP.Save(imageFile, Imaging.ImageFormat.Jpeg)
+            Using fs As New IO.FileStream(imageFile, IO.FileMode.Create)
+                objBMP.Save(fs, Imaging.ImageFormat.Jpeg)
+            End Using
             objBMP.Dispose()
         End With
 
         imageFile = Nothing
 
         ' Disposing the form closes it.
+        Me.Close()     ' Mono re-enables the owner of a modal dialog only when it is closed before it is disposed
         Me.Dispose()
 
     End Sub

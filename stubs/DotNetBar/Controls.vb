@@ -173,6 +173,18 @@ Namespace DevComponents.DotNetBar.Controls
     Public Class RichTextBoxEx
         Inherits RichTextBox
         Public ReadOnly Property BackgroundStyle As New DevComponents.DotNetBar.ElementStyle
+
+        ' RichEdit takes the \par that closes an RTF text as the end of its last paragraph; Mono's reader adds it as
+        ' a line break of its own (an empty box would read vbLf), so that line break is taken off again.
+        Public Shadows Property Rtf As String
+            Get
+                Return MyBase.Rtf
+            End Get
+            Set(value As String)
+                MyBase.Rtf = value
+                If Text.EndsWith(vbLf) Then [Select](TextLength - 1, 1) : SelectedText = ""
+            End Set
+        End Property
     End Class
 
     ' A check box; with CheckBoxStyle RadioButton it acts as a radio button among the radio-style

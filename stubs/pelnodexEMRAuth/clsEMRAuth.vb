@@ -27,7 +27,10 @@ Namespace pelnodexEMRAuth
                 frm.Controls.AddRange({pic, cmdClear, cmdOk})
                 If frm.ShowDialog() <> DialogResult.OK Then Return False
                 IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(signFile))
-                pad.Save(signFile, Imaging.ImageFormat.Jpeg)
+                ' Through a stream: GDI+ would take the path's backslashes as part of the file name under Mono.
+                Using fs As New IO.FileStream(signFile, IO.FileMode.Create)
+                    pad.Save(fs, Imaging.ImageFormat.Jpeg)
+                End Using
             End Using
             Return True
         End Function

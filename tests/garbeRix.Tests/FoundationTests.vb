@@ -21,6 +21,7 @@ Public Class FoundationTests
         Assert.Equal("구일", doctorNameSeeks("91", "20201231"))
         Assert.Equal("", doctorNameSeeks("91", "20210101", lic, tel, dept, sub1, room))
         Assert.Equal("", lic & tel & dept & sub1 & room)
+        TestEnv.Exec("DELETE FROM doctor WHERE doctor_code IN ('90','91')")
     End Sub
 
     <Fact>
@@ -44,6 +45,8 @@ Public Class FoundationTests
         Assert.True(wjRead("00000091", yuhyung, "20250101", rec))
         Assert.Equal("20190101", rec.Chymd)
         Assert.False(wjRead("99999999", yuhyung, "20250101", rec))
+        TestEnv.Exec("DELETE FROM bh WHERE bh_chart = '00000091'")
+        TestEnv.Exec("DELETE FROM wj WHERE wj_chart = '00000091'")
     End Sub
 
     <Fact>
