@@ -336,7 +336,7 @@ Partial Class frmHIEForm
         Me.pnlMouseSign.Controls.Add(Me.cmdSign)
         Me.pnlMouseSign.Location = New System.Drawing.Point(0, 68)
         Me.pnlMouseSign.Name = "pnlMouseSign"
-        Me.pnlMouseSign.Size = New System.Drawing.Size(360, 115)
+        Me.pnlMouseSign.Size = New System.Drawing.Size(360, 100)
         Me.pnlMouseSign.TabIndex = 6
         Me.pnlMouseSign.Visible = False
         '
@@ -345,7 +345,7 @@ Partial Class frmHIEForm
         Me.imgSign.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.imgSign.Location = New System.Drawing.Point(8, 5)
         Me.imgSign.Name = "imgSign"
-        Me.imgSign.Size = New System.Drawing.Size(250, 105)
+        Me.imgSign.Size = New System.Drawing.Size(250, 85)
         Me.imgSign.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.imgSign.TabIndex = 0
         Me.imgSign.TabStop = False
