@@ -50,6 +50,16 @@ Namespace DevComponents.DotNetBar
         Public Property GlobalItem As Boolean
         Public Event Click As EventHandler
 
+        ' The panel a tab item shows (SuperTabItem, TabItem).
+        Public Property AttachedControl As Control
+            Get
+                Return Attached
+            End Get
+            Set(value As Control)
+                Attached = value : Changed()
+            End Set
+        End Property
+
         Public Property Text As String
             Get
                 Return _text

@@ -121,14 +121,6 @@ Namespace DevComponents.DotNetBar
 
     Public Class SuperTabItem
         Inherits BaseItem
-        Public Property AttachedControl As Control
-            Get
-                Return Attached
-            End Get
-            Set(value As Control)
-                Attached = value : Changed()
-            End Set
-        End Property
     End Class
 
     Public Class SuperTabControlPanel
@@ -166,15 +158,6 @@ Namespace DevComponents.DotNetBar
         Public Sub New(container As IContainer)
             If container IsNot Nothing Then container.Add(Me)
         End Sub
-
-        Public Property AttachedControl As Control
-            Get
-                Return Attached
-            End Get
-            Set(value As Control)
-                Attached = value : Changed()
-            End Set
-        End Property
     End Class
 
     Public Class TabControlPanel

@@ -4,12 +4,47 @@ Imports CT = FarPoint.Win.Spread.CellType
 
 Namespace FarPoint.Win.Spread
 
+    ' What a cell and a column both carry: a cell type and alignments; a change tells the sheet.
+    Public MustInherit Class StyledPart
+        Protected _type As CT.BaseCellType
+        Private _h As CellHorizontalAlignment, _v As CellVerticalAlignment
+
+        Public Property CellType As CT.BaseCellType
+            Get
+                Return _type
+            End Get
+            Set(v As CT.BaseCellType)
+                _type = v : Changed()
+            End Set
+        End Property
+
+        Public Property HorizontalAlignment As CellHorizontalAlignment
+            Get
+                Return _h
+            End Get
+            Set(v As CellHorizontalAlignment)
+                _h = v : Changed()
+            End Set
+        End Property
+
+        Public Property VerticalAlignment As CellVerticalAlignment
+            Get
+                Return _v
+            End Get
+            Set(v As CellVerticalAlignment)
+                _v = v : Changed()
+            End Set
+        End Property
+
+        Protected MustOverride Sub Changed()
+    End Class
+
     Public Class Cell
+        Inherits StyledPart
         Friend Sheet As SheetView     ' Nothing for a cell outside the sheet
         Friend Owner As Row           ' Nothing for a header cell
         Friend Col As Integer
-        Private _value As Object, _type As CT.BaseCellType, _fore, _back As Color
-        Private _h As CellHorizontalAlignment, _v As CellVerticalAlignment
+        Private _value As Object, _fore, _back As Color
         Public Property Tag As Object
         Public Property Locked As Boolean
         Public Property ColumnSpan As Integer = 1
@@ -33,15 +68,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property CellType As CT.BaseCellType
-            Get
-                Return _type
-            End Get
-            Set(v As CT.BaseCellType)
-                _type = v : Changed()
-            End Set
-        End Property
-
         Public Property ForeColor As Color
             Get
                 Return _fore
@@ -60,24 +86,6 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property HorizontalAlignment As CellHorizontalAlignment
-            Get
-                Return _h
-            End Get
-            Set(v As CellHorizontalAlignment)
-                _h = v : Changed()
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Return _v
-            End Get
-            Set(v As CellVerticalAlignment)
-                _v = v : Changed()
-            End Set
-        End Property
-
         ' The cell type in force: the cell's own, else its column's, else plain text.
         Friend ReadOnly Property Shown As CT.BaseCellType
             Get
@@ -87,7 +95,7 @@ Namespace FarPoint.Win.Spread
             End Get
         End Property
 
-        Private Sub Changed()
+        Protected Overrides Sub Changed()
             If Sheet IsNot Nothing Then Sheet.Notify(If(Owner Is Nothing, SheetView.AllChanged, Owner.Pos), Col)
         End Sub
     End Class
@@ -111,9 +119,9 @@ Namespace FarPoint.Win.Spread
     End Class
 
     Public Class Column
+        Inherits StyledPart
         Friend Sheet As SheetView, Pos As Integer
-        Private _w As Single = 60, _vis As Boolean = True, _locked As Boolean, _type As CT.BaseCellType
-        Private _h As CellHorizontalAlignment, _v As CellVerticalAlignment
+        Private _w As Single = 60, _vis As Boolean = True, _locked As Boolean
         Public Property Tag As Object
         Public Property Resizable As Boolean = True
 
@@ -161,34 +169,7 @@ Namespace FarPoint.Win.Spread
             End Set
         End Property
 
-        Public Property CellType As CT.BaseCellType
-            Get
-                Return _type
-            End Get
-            Set(v As CT.BaseCellType)
-                _type = v : Changed()
-            End Set
-        End Property
-
-        Public Property HorizontalAlignment As CellHorizontalAlignment
-            Get
-                Return _h
-            End Get
-            Set(v As CellHorizontalAlignment)
-                _h = v : Changed()
-            End Set
-        End Property
-
-        Public Property VerticalAlignment As CellVerticalAlignment
-            Get
-                Return _v
-            End Get
-            Set(v As CellVerticalAlignment)
-                _v = v : Changed()
-            End Set
-        End Property
-
-        Private Sub Changed()
+        Protected Overrides Sub Changed()
             If Sheet IsNot Nothing Then Sheet.Notify(SheetView.AllChanged, Pos)
         End Sub
     End Class
