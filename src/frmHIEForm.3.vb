@@ -189,7 +189,7 @@ Partial Public Class frmHIEForm
         If consentAbolition Then
 
             With sprKwamok.Sheets(0)
-                .RowCount = (.GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)) - 1
+                .RowCount = (.GetLastNonEmptyRow(FarPoint.Win.Spread.NonEmptyItemFlag.Data)) + 1
             End With
 
             If withdrawalRecordInsert(cdaO, SignType) = False Then Return False

@@ -418,6 +418,8 @@ nextI:
                 .Cells(1, .Columns("요양기호").Index).Value = sID
                 .Cells(1, .Columns("병원전화번호").Index).Value = sTel
                 .Cells(1, .Columns("병원우편번호").Index).Value = sPost
+                .Cells(1, .Columns("병원주소(기본)").Index).Value = sAddr
+                .Cells(1, .Columns("병원주소(상세)").Index).Value = ""
             End With
 
             Me.Close()     ' Mono re-enables the owner of a modal dialog only when it is closed before it is disposed

@@ -308,6 +308,8 @@ Partial Public Class frmHIEManagement
             mpiID = ""
             If getMPIId(Trim(txtChart.Text), mpiID) Then
                 patListLoad(mpiID)
+            Else
+                sprPatList.Sheets(0).RowCount = 0
             End If
         End If
 

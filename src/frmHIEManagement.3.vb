@@ -424,6 +424,7 @@ Partial Public Class frmHIEManagement
             Exit Sub
         End If
 
+        sprPatList.Sheets(0).RowCount = 0
         Call patientHistoryList(pmpiID, pSymd, pEymd)
     End Sub
 

@@ -32,7 +32,7 @@ Partial Public Class frmHIEManagement
             ' scheduled or in progress is kept.
             Select Case Trim(documentType)
                 Case "57133-1", "11488-4", "18761-7"
-                    If UCase(nrRecord.taskValue) = "REQUEST_SCHEDULE  " And UCase(nrRecord.taskStatus) = "COMPLETED" Or UCase(nrRecord.taskStatus) = "IN_PROGRESS" Then
+                    If UCase(nrRecord.taskValue) = "SCHEDULE" And UCase(nrRecord.taskStatus) = "COMPLETED" Or UCase(nrRecord.taskStatus) = "IN_PROGRESS" Then
                         Msg("이미 예약완료되거나, 진료중인 의뢰서는 취소할 수 없습니다.!!", MessageBoxButtons.OK, 1, "진료정보교류사업")
                         Exit Sub
                     End If
@@ -188,8 +188,7 @@ Partial Public Class frmHIEManagement
             Query = Query + " ( jd_ymd, jd_time, jd_chart, jd_jinchal, jd_saup, jd_check, jd_suname, jd_jumin, jd_sex, jd_nai, jd_boryu, jd_yuhyung, jd_chymd, jd_sayu, jd_username, jd_er, jd_chojae, "
             Query = Query + " jd_gongsang, jd_yewe, jd_etc1, jd_etc2, jd_etc3 ) "
             Query = Query + " VALUES ( "
-            ' "hh" is the 12-hour clock, so 14:05:09 is stored as 020509 in jd_time.
-            Query = Query + " '" + sqlValue(Ymd) + "', '" + Format(Date.Now, "hhmmss") + "', '" + sqlValue(Chart) + "', '" + sqlValue(Jinchal) + "', '" + sqlValue(Saup) + "', '0', '" + sqlValue(Suname) + "', '', '" + sqlValue(Sex) + "', "
+            Query = Query + " '" + sqlValue(Ymd) + "', '" + Format(Date.Now, "HHmmss") + "', '" + sqlValue(Chart) + "', '" + sqlValue(Jinchal) + "', '" + sqlValue(Saup) + "', '0', '" + sqlValue(Suname) + "', '', '" + sqlValue(Sex) + "', "
             Query = Query + " '" + sqlValue(Age) + "', '0', '" + sqlValue(Yuhyung) + "', '" + sqlValue(Chymd) + "', '', '" + sqlValue(USERNAME) + "', '', '', '', '' , '' , '' , ''  ) "
             My_EXECUTE(myCon, Query, WSREC.DBDir)
             Return True

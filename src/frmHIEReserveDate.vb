@@ -30,5 +30,6 @@ Public Class frmHIEReserveDate
 
         ' Stays unset when rejected.
         reserveDate = reserveYmd & reserveTime
+        Call cmdExit_Click(sender, e)
     End Sub
 End Class

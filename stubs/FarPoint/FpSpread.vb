@@ -45,7 +45,7 @@ Namespace FarPoint.Win.Spread
 
         Private WithEvents grid As New DataGridView()
         Private WithEvents editor As ComboBox
-        Private initCount, active As Integer, syncing As Boolean
+        Private initCount, active As Integer, syncing, clicking As Boolean
         Private _hPolicy, _vPolicy As ScrollBarPolicy
         Public ReadOnly Property Sheets As SheetViewCollection
         Public ReadOnly Property HorizontalScrollBar As New SpreadScrollBar()
@@ -304,6 +304,20 @@ Namespace FarPoint.Win.Spread
                 grid.CurrentCell = grid(e.ColumnIndex, e.RowIndex)
                 If grid.BeginEdit(True) AndAlso editor IsNot Nothing AndAlso editor.Visible Then editor.DroppedDown = True
             End If
+        End Sub
+
+        ' A click on the current cell starts no typing there (the grid's own would take the second click of a
+        ' double-click); typing or F2 still does.
+        Private Sub grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles grid.CellBeginEdit
+            e.Cancel = clicking AndAlso TypeOf grid(e.ColumnIndex, e.RowIndex) Is DataGridViewTextBoxCell
+        End Sub
+
+        Private Sub grid_MouseDown(sender As Object, e As MouseEventArgs) Handles grid.MouseDown
+            clicking = True
+        End Sub
+
+        Private Sub grid_MouseUp(sender As Object, e As MouseEventArgs) Handles grid.MouseUp
+            clicking = False
         End Sub
 
         Private Sub grid_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid.CellDoubleClick

@@ -26,7 +26,12 @@ Namespace Mono.WebKit
     Friend Class StandInAttribute
         Inherits ProxyAttribute
         Public Overrides Function CreateInstance(serverType As Type) As MarshalByRefObject
-            Return New Stand(serverType, GetType(IWebBrowser), New Engine()).GetTransparentProxy()
+            Dim s As New Stand(serverType, GetType(IWebBrowser), New Engine())
+            ' Mono calls a context-bound proxy's server directly, not through Invoke, when the caller's context is the
+            ' proxy's: a new proxy has none, nor has the finalizer thread that disposes an undisposed WebBrowser. A
+            ' context of its own sends every call through Invoke.
+            GetType(RealProxy).GetField("_targetContext", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(s, New Contexts.Context())
+            Return s.GetTransparentProxy()
         End Function
     End Class
 

@@ -167,13 +167,20 @@ Public Class ConsentTests
                              Assert.Equal({"진료과목 동의 철회 사유가 없습니다.!!", "의료기관 동의철회 사유가 없습니다.!!"}, MsgLog)
                              Assert.Empty(Stored())
                              f.txtReasonForInstitution.Text = "기관 사유"
+                             ' A second department; the printed withdrawal lists both and the form keeps them.
+                             kw.Cells(1, 0).Value = CType(kw.Cells(0, 0).CellType, CellType.ComboBoxCellType).Items(0)
+                             f.cmdInfo.PerformClick()
+                             Dim doc = Application.OpenForms.OfType(Of frmHIEHtmlDocument)().Single()
+                             Assert.Contains("0400, 0100", doc.webbrowserCDA.DocumentText)
+                             doc.Close()
+                             Assert.Equal(2, kw.RowCount)
                              f.cmdButton.PerformClick()
                          End Sub)
         Dim w = Stored().Single().Withdrawal
         Assert.Equal(3, w.PolicyType)
         Assert.Equal(picked, w.WithdrawalOrganizations.Select(Function(o) o.OID))
         Assert.Equal("기관 사유", w.WithdrawalOrganizationReason)
-        Assert.Equal({"0400"}, w.WithdrawalDepartmentCodes)
+        Assert.Equal({"0400", "0100"}, w.WithdrawalDepartmentCodes)
         Dim mpi As String = ""
         Assert.True(modHIEClient.getMPIId("00000001", mpi))
         ' A whole withdrawal (policy 2) needs its reason and ends the consent.
@@ -203,6 +210,7 @@ Public Class ConsentTests
                                       Dim html = doc.webbrowserCDA.DocumentText
                                       Assert.Contains(If(abolition, "<h1>진료정보교류 동의철회서</h1>", "<h1>진료정보교류 동의서</h1>"), html)
                                       Assert.Contains("홍길동", html)
+                                      Assert.Contains("서면동의", html)          ' the sign type's label
                                       doc.Close()
                                   End Sub)
         Next
@@ -274,7 +282,7 @@ Public Class ConsentTests
                     d.dtpSymd.Value = later.Date
                     d.tdbTime.Value = later
                     d.cmdOk.PerformClick()
-                    d.cmdExit.PerformClick()
+                    Assert.True(d.IsDisposed)                   ' 등록 closes the dialog
                 End Sub)
         Assert.Equal(Format(later, "yyyyMMddHHmm") & "01", got)
         Assert.True(m.Enabled)

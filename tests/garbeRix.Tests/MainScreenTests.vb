@@ -144,6 +144,13 @@ Public Class MainScreenTests
         Assert.Equal({"동의서", "진료의뢰서"}, Enumerable.Range(0, 2).Select(Function(r) Cell(m.sprPatList.Sheets(0), r, "문서명")))
         TestEnv.CallPrivate(m, "sprPatList_CellDoubleClick", m.sprPatList, New CellClickEventArgs(1, 1))
         Assert.Contains("급성 비인두염", m.WebBrowser1.DocumentText)
+        TestEnv.CallPrivate(m, "patListLoad", "MPI-NONE")              ' another patient's history starts empty
+        Assert.Equal(0, m.sprPatList.Sheets(0).RowCount)
+        TestEnv.CallPrivate(m, "patListLoad", m.sprList02.Sheets(0).Cells(0, m.sprList02.Sheets(0).Columns("mpiID").Index).Value)
+        m.txtChart.Text = "00000099"                            ' 조회 for a patient without MPI id
+        Click(m, "cmdSeek_Click")
+        Assert.Equal(0, m.sprPatList.Sheets(0).RowCount)
+        m.txtChart.Text = Chart
         Tab(m, "tabHie01")
         Click(m, "cmdSeek_Click")
         Assert.Equal(2, m.sprList01.Sheets(0).RowCount)         ' consent and referral, both sent
@@ -224,7 +231,6 @@ Public Class MainScreenTests
                    Else
                        r.dtpSymd.Value = tomorrow
                        r.cmdOk.PerformClick()
-                       r.cmdExit.PerformClick()
                    End If
                End Sub)
         Assert.Equal("A|" & Format(tomorrow, "yyyyMMdd") & "|" & ymd & "00001",
@@ -242,6 +248,8 @@ Public Class MainScreenTests
         m.cmbJinchal.SelectedIndex = 0
         Click(m, "cmdStatus02_Click")
         Assert.Equal("01|1|0|홍길동", TestEnv.Scalar("SELECT CONCAT(jd_jinchal, '|', jd_saup, '|', jd_check, '|', jd_suname) FROM jd WHERE jd_chart = @p0 AND jd_ymd = @p1", Chart, ymd))
+        Dim jdTime = TimeSpan.ParseExact(TestEnv.Scalar("SELECT jd_time FROM jd WHERE jd_chart = @p0", Chart), "hhmmss", Nothing)
+        Assert.InRange((Now.TimeOfDay - jdTime).TotalMinutes, -1, 5)  ' the 24-hour clock
         Assert.Equal("IN_PROGRESS", Cell(m.sprList02.Sheets(0), 0, "taskStatus"))
         Click(m, "cmdStatus02_Click")
         Assert.Equal("홍길동님은 이미 접수된 환자입니다.!!", MsgLog.Last())
@@ -272,6 +280,8 @@ Public Class MainScreenTests
         Click(m, "cmdStatus03_Click")
         Dim r = Application.OpenForms.OfType(Of frmHIERequest)().Single()
         Assert.Equal({"1.2.410.100110.40.2.1.3", id, bhR.organizationID, Chart}, {r.documentType, r.prevRequestID, r.prevReqInstituteOID, wjR.Chart})
+        CancelSent(m, id)                                       ' a booked referral is not cancelled
+        Assert.Equal("이미 예약완료되거나, 진료중인 의뢰서는 취소할 수 없습니다.!!", MsgLog.Last())
     End Sub
 
     <Fact>
@@ -311,6 +321,14 @@ Public Class MainScreenTests
         Click(m, "cmdHistory_Click")
         Dim h = Application.OpenForms.OfType(Of frmHIEHtmlDocument)().Single()
         Assert.Contains("타이레놀정", h.webbrowserCDA.DocumentText)
+        Abandon(h)
+    End Sub
+
+    ' What exit leaves to the finalizer, as the program's exit does with a document window open: its browser,
+    ' never disposed. Its finalizer must let the run end cleanly.
+    Private Shared Sub Abandon(h As frmHIEHtmlDocument)
+        h.webbrowserCDA.Parent.Controls.Remove(h.webbrowserCDA)
+        h.webbrowserCDA = Nothing
     End Sub
 
     <Fact>

@@ -121,11 +121,23 @@ Public Class RequestTests
         Assert.Equal(1, f.sprSk.Sheets(0).RowCount)
         Assert.Equal("I10", Cell(f.sprSk, 0, "상병코드"))
 
+        ' A user's double-click on the current cell of the X-ray list: the first click starts no editing there.
+        f.tabSeek.SelectedTab = f.tabSeek.Tabs("STI_Left04")
+        Dim g = CType(f.sprSeek04.Controls(0), DataGridView)
+        Dim at = g.GetCellDisplayRectangle(g.CurrentCell.ColumnIndex, 0, False).Location + New Drawing.Size(3, 3)
+        Cursor.Position = g.PointToScreen(at)
+        For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseDown", "OnDoubleClick", "OnMouseUp"}
+            Dim m = GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            m.Invoke(g, {If(name = "OnDoubleClick", EventArgs.Empty, New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))})
+            Assert.False(g.IsCurrentCellInEditMode)
+        Next
+        Assert.Equal(1, f.sprXray.Sheets(0).RowCount)
+
         f.tabSeek.SelectedTab = f.tabSeek.Tabs("STI_Left03")
         TestEnv.CallPrivate(f, "전체이동ToolStripMenuItem_Click_1", Nothing, EventArgs.Empty)
         Assert.Equal(2, f.sprLab.Sheets(0).RowCount)
         TestEnv.CallPrivate(f, "모든내역이동ToolStripMenuItem_Click", Nothing, EventArgs.Empty)
-        Assert.Equal({3, 1, 4, 1}, {f.sprSk, f.sprJy, f.sprLab, f.sprXray}.Select(Function(s) s.Sheets(0).RowCount))
+        Assert.Equal({3, 1, 4, 2}, {f.sprSk, f.sprJy, f.sprLab, f.sprXray}.Select(Function(s) s.Sheets(0).RowCount))
         Assert.Equal("1일 3회 식후 30분", Cell(f.sprJy, 0, "용법"))
 
         f.sprSk.Sheets(0).SetActiveCell(0, 0)
@@ -159,6 +171,7 @@ Public Class RequestTests
             End Sub)
         Assert.True(Usable(f))
         Assert.Equal({"샘플종합병원", "1.2.410.100110.10.22222222", "22222222"}, {Cell(f.sprHospital, 1, "병원이름"), Cell(f.sprHospital, 1, "OID"), Cell(f.sprHospital, 1, "요양기호")})
+        Assert.Equal("서울특별시 강남구 테헤란로 200", Trim(Cell(f.sprHospital, 1, "병원주소(기본)") & " " & Cell(f.sprHospital, 1, "병원주소(상세)")))
     End Sub
 
     <Fact>

@@ -88,10 +88,10 @@
   <xsl:template name="method">
     <xsl:param name="m"/>
     <xsl:choose>
-      <xsl:when test="$m='0'">서면</xsl:when>
-      <xsl:when test="$m='1'">전자</xsl:when>
-      <xsl:when test="$m='2' or $m='3'">공동인증서</xsl:when>
-      <xsl:when test="$m='5'">수기</xsl:when>
+      <xsl:when test="$m='0'">전자서명</xsl:when>
+      <xsl:when test="$m='1'">서면동의</xsl:when>
+      <xsl:when test="$m='2'">온라인동의</xsl:when>
+      <xsl:when test="$m='5'">마우스서명</xsl:when>
       <xsl:otherwise><xsl:value-of select="$m"/></xsl:otherwise>
     </xsl:choose>
   </xsl:template>
