@@ -83,14 +83,11 @@ Partial Public Class frmHIEForm
             Case "2", "3" '공동인증서
 
             Case "5" '수기
-                SignString = imgSign.Tag
-                ' When no image path is on the tag, the fixed temporary file is used. Dir returns
+                ' The tag holds the file of the signature drawn on this form, if any. Dir returns
                 ' "" when that file is missing, which stops the send.
-                If imgSign.Tag = Nothing Then
-                    SignString = APPPATH & "\tmp\hiesign.jpg"
-                End If
+                SignString = imgSign.Tag
 
-                If Trim(SignString) = "" Or Dir(SignString) = "" Then
+                If Trim(SignString) = "" OrElse Dir(SignString) = "" Then
                     Msg("서명을 하셔야합니다.!!", MessageBoxButtons.OK, 1, "진료정보교류사업")
                     Return False
                 End If
@@ -270,10 +267,10 @@ Partial Public Class frmHIEForm
             Return False
         End If
 
-        ' The relation code is taken from the first two characters of the selected item and must
-        ' fall between 0 and 13.
+        ' The relation code is taken from the first two characters of the selected item; one must
+        ' be chosen, and it must fall between 0 and 13.
         Dim GuardianRelation As String = Trim(Strings.Left(cmbGuardianRelation.SelectedItem, 2))
-        If (Val(GuardianRelation) < 0) Or (Val(GuardianRelation) > 13) Then
+        If GuardianRelation = "" Or (Val(GuardianRelation) < 0) Or (Val(GuardianRelation) > 13) Then
             MsgBox("환자와의 관계를 선택하세요.!!", vbInformation, "진료정보교류사업")
             Return False
         End If

@@ -100,16 +100,15 @@ Partial Public Class frmHIEForm
 
         ' The previous image and its file are removed first, so the picture shown afterward comes
         ' from the new signing session.
-        If Not imgSign.Image Is Nothing Then
-            pictureClear()
-        End If
+        pictureClear()
 
         Call signFormShow()
     End Sub
     Private Sub pictureClear()
 
-        imgSign.Image.Dispose()
+        If Not imgSign.Image Is Nothing Then imgSign.Image.Dispose()
         imgSign.Image = Nothing
+        imgSign.Tag = Nothing
 
         Dim signImagePath As String = CType(BasePath & "\tmp\hiesign.jpg", String)
 
@@ -127,10 +126,12 @@ Partial Public Class frmHIEForm
         imageUrls = BasePath & "\tmp\hiesign.jpg"
 
 
-        ' FileMode.Open needs the file to exist, and the file is read only after the signing
+        ' The file exists only when the signing dialog was closed by 적용; it is read after the
         ' dialog has closed.
+        If Not File.Exists(imageUrls) Then Exit Sub
         Dim fs As New System.IO.FileStream(imageUrls, IO.FileMode.Open, IO.FileAccess.Read)
         imgSign.Image = Image.FromStream(fs)
+        imgSign.Tag = imageUrls
 
         fs.Close()
     End Sub

@@ -46,7 +46,8 @@ Partial Public Class frmHIEManagement
             Return False
         End If
 
-        ' mpiID is never filled here, so loading a patient always blanks txtMpiID.
+        ' A patient without consent has no MPI id, so txtMpiID is blanked.
+        Call getMPIId(Chart, mpiID)
         Call injukDisplay(Chart, Suname, Sex, Age, birthDay, mpiID)
 
         Return True

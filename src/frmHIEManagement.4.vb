@@ -226,7 +226,7 @@ Partial Public Class frmHIEManagement
         bResult = jupsuAdd(Chart, wRec.Yuhyung, Ymd, Jinchal, Saup, wRec.Suname, wRec.Sex, Age, wRec.Chymd)
         ' JubsuGubun is a fixed non-empty value, so the check below always passes whenever bResult
         ' is True.
-        JubsuGubun = "REQUEST_SCHEDULE"
+        JubsuGubun = "PERFORM"
         If bResult Then
             '----------------------------------------------------------------
             ' 문서 상태 변경

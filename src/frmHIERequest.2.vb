@@ -394,8 +394,9 @@ Partial Public Class frmHIERequest
         sSQL = sSQL & " AND jr_chart = '" & MySql.Data.MySqlClient.MySqlHelper.EscapeString(wjR.Chart & "") & "' "
         ' Rows with jr_dc = '1' are left out of the list.
         sSQL = sSQL & " AND jr_dc <> '1' "
+        sSQL = sSQL & " AND jr_ymd BETWEEN @p0 AND @p1 "
         sSQL = sSQL & " ORDER BY jr_ymd DESC, jr_weibgu ASC, jr_yuhyung ASC, jr_jinchal ASC "
-        Dim dT As DataTable = My_SELECT(myCon, sSQL, jinryoDB)
+        Dim dT As DataTable = My_SELECT(myCon, sSQL, jinryoDB, Symd, Eymd)
 
         If dT.Rows.Count < 1 Then
             dT.Dispose()

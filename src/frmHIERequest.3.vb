@@ -15,7 +15,7 @@ Partial Public Class frmHIERequest
     ''' </summary>
     Private Sub ComboValueSetting(ByVal sprObj As Object, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         Dim Idx As Integer
-        Dim [cType] As New ComboBoxCellType
+        Dim [cType] As ComboBoxCellType = sprObj.ActiveSheet.Cells.Get(Row, Col).CellType
         With sprObj.ActiveSheet
             .Cells.Get(Row, Col).CellType = [cType]
 
@@ -35,7 +35,7 @@ Partial Public Class frmHIERequest
     ''' </summary>
     Private Sub ComboValueSetting2(ByVal sprObj As Object, ByVal Row As Integer, ByVal Col As Integer, ByVal Value As String)
         Dim Idx As Integer
-        Dim [cType] As New ComboBoxCellType
+        Dim [cType] As ComboBoxCellType = sprObj.ActiveSheet.Cells.Get(Row, Col).CellType
         With sprObj.ActiveSheet
             .Cells.Get(Row, Col).CellType = [cType]
 
@@ -86,7 +86,17 @@ Partial Public Class frmHIERequest
             [cType].Items = itemData
             [cType].ItemData = itemData
             [cType].EditorValue = EditorValue.ItemData
+            ' The doctor list is the designer's editable combo, so a name can still be typed.
+            Dim staffType As ComboBoxCellType = .Cells(1, .Columns("담당의사").Index).CellType
+            staffType.Items = New String() {}
             If getMedicalStaff(lstResult, hosID, hosOID) Then
+                ' Name, licence, department code and name, as sprHospital_ComboCloseUp splits them.
+                Dim staffList(UBound(lstResult)) As String
+                For Idx = 0 To UBound(lstResult)
+                    staffList(Idx) = lstResult(Idx).Name & " " & lstResult(Idx).License & " " & lstResult(Idx).deptCode & " " & lstResult(Idx).deptName
+                Next
+                staffType.Items = staffList
+                staffType.ItemData = staffList
                 ComboValueSetting(sprHospital, 1, 2, hosID)
             End If
 
@@ -368,6 +378,7 @@ Partial Public Class frmHIERequest
         End Select
 
         hieListSetting(hList, seqNo)
+        hList.documentType = tmpType
 
         cResult = addDocument(cdaO, mpiID, documentType, prevRequestID, attachFile, fPath, bFlag, nText, oText)
 

@@ -513,8 +513,8 @@ Partial Public Class frmHIERequest
 
             Medications(Row - 1).RepeatNumber = naeyorkR(Row).Haesu
             Medications(Row - 1).Period = naeyorkR(Row).Chongto
-            If Trim(naeyorkR(Row).Yongbup) <> "" Then
-                Medications(Row - 1).Usage = naeyorkR(Row).Yongbup
+            If Trim(naeyorkR(Row).yongbupName) <> "" Then
+                Medications(Row - 1).Usage = naeyorkR(Row).yongbupName
             End If
 
             ' 2.16.840.1.113883.6.73 is the ATC code system identifier. It is paired with the name

@@ -37,9 +37,9 @@ Partial Public Class frmHIERequest
 
                 Call hospitalInfoLoad(nHospital)
             Case sv.Columns("담당의사").Index
-                ' Needs at least four space-separated parts. Element 0 is ignored; 1 is the
-                ' licence number, 2 the subject code and 3 the name. Double spaces create empty
-                ' parts and shift these positions.
+                ' Needs at least four space-separated parts. Element 0 is the doctor's name, which
+                ' stays in the cell; 1 is the licence number, 2 the subject code and 3 the name.
+                ' Double spaces create empty parts and shift these positions.
                 Dim nDatas() As String = Strings.Split(sv.Cells(e.Row, sv.Columns("담당의사").Index).Value, Strings.Space(1))
                 Dim nMedicalNo As String = ""
                 Dim nKwamok As String = ""
@@ -66,6 +66,7 @@ Partial Public Class frmHIERequest
 
                 sv.Cells(e.Row, sv.Columns("과목명").Index).Value = tmpName
                 sv.Cells(e.Row, sv.Columns("면허번호").Index).Value = nMedicalNo
+                sv.Cells(e.Row, sv.Columns("담당의사").Index).Value = nDatas(0)
 
             Case sv.Columns("과목").Index
                 Dim nKwamok As String = ""

@@ -4,7 +4,7 @@
 ' the Spread events:
 ' CellClick, CellDoubleClick (RowHeader when the row header is hit), ButtonClicked on a button cell,
 ' ComboDropDown / ComboCloseUp around a combo cell's list, KeyDown. A click on a check cell ticks or
-' unticks it; edits and picks go back into the sheet's cells.
+' unticks it; edits, picks and text typed into an editable combo go back into the sheet's cells.
 Imports CT = FarPoint.Win.Spread.CellType
 
 Namespace FarPoint.Win.Spread
@@ -374,6 +374,14 @@ Namespace FarPoint.Win.Spread
             editor = TryCast(e.Control, ComboBox)
             Dim t = TryCast(ActiveSheet.Cells(grid.CurrentCell.RowIndex, grid.CurrentCell.ColumnIndex).Shown, CT.ComboBoxCellType)
             If editor IsNot Nothing AndAlso t IsNot Nothing Then editor.DropDownWidth = Math.Max(editor.Width, t.ListWidth)
+            If editor IsNot Nothing Then editor.DropDownStyle = If(t IsNot Nothing AndAlso t.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+        End Sub
+
+        ' Text typed into an editable combo becomes one of the grid cell's items, so that it goes into the sheet's cell.
+        Private Sub grid_CellValidating(sender As Object, e As DataGridViewCellValidatingEventArgs) Handles grid.CellValidating
+            Dim gc = TryCast(grid(e.ColumnIndex, e.RowIndex), DataGridViewComboBoxCell)
+            If gc Is Nothing OrElse editor Is Nothing OrElse editor.DropDownStyle <> ComboBoxStyle.DropDown OrElse Not grid.IsCurrentCellInEditMode Then Return
+            If Not gc.Items.Contains(editor.Text) Then gc.Items.Add(editor.Text)
         End Sub
 
         ' Opening a combo's list raises ComboDropDown; the list then shows the items the cell has after it.

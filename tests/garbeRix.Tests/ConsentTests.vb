@@ -120,6 +120,17 @@ Public Class ConsentTests
                 Assert.Equal("Patient", doc.Signatures(0).RoleType)
             End If
         Next
+        ' A new form, the last signature's file still there: it sends only what is drawn on it, and the pad closed
+        ' without 적용 leaves its box empty.
+        TestEnv.Ready()
+        Consent(m, False, Sub(f)
+                              f.cmbSign.SelectedItem = "마우스서명"
+                              f.cmdButton.PerformClick()
+                              Assert.Equal("서명을 하셔야합니다.!!", MsgLog.Single())
+                              OnShown(Function(p) TypeOf p Is frmHIESignForm, Sub() f.cmdSign.PerformClick(), Sub(p) p.Close())
+                              Assert.Null(f.imgSign.Image)
+                          End Sub)
+        Assert.Empty(Stored())
         m.Close()
     End Sub
 
@@ -258,6 +269,7 @@ Public Class ConsentTests
                                          f.cmbRelation.SelectedIndex = 1
                                          f.txtGuardianTel.Text = "010-3333-4444"
                                          f.txtGuardianBirth.Text = "19900101"
+                                         Assert.Single(TestEnv.CloseBoxesDuring(Sub() f.cmdButton.PerformClick()))   ' no relation chosen
                                          f.cmbGuardianRelation.SelectedIndex = 1
                                          f.cmdButton.PerformClick()
                                      End Sub)

@@ -129,14 +129,15 @@ Public Class MainScreenTests
         Dim m = Screen("")
         Assert.True(m.chkAll.Checked)
         m.chkAll.Checked = False
+        Dim mpiID As String = Consent()
         During(Sub() Click(m, "cmdInjuk_Click"), Sub(f)
                                                      f.Controls.OfType(Of TextBox)().First().Text = "홍길동"
                                                      Press(f, "검색") : Press(f, "선택")
                                                  End Sub)
         Assert.Equal(Chart, m.txtChart.Text)
-        Assert.Equal("홍길동", m.txtSuname.Text)
+        Assert.Equal({"홍길동", mpiID}, {m.txtSuname.Text, m.txtMpiID.Text})
 
-        Referral(m, Consent())
+        Referral(m, mpiID)
         Click(m, "cmdSeek_Click")                               ' the start shows 수신문서
         Assert.Equal(1, m.sprList02.Sheets(0).RowCount)
         Assert.Equal("진료의뢰서", Cell(m.sprList02.Sheets(0), 0, "문서유형"))
@@ -251,6 +252,7 @@ Public Class MainScreenTests
         Dim jdTime = TimeSpan.ParseExact(TestEnv.Scalar("SELECT jd_time FROM jd WHERE jd_chart = @p0", Chart), "hhmmss", Nothing)
         Assert.InRange((Now.TimeOfDay - jdTime).TotalMinutes, -1, 5)  ' the 24-hour clock
         Assert.Equal("IN_PROGRESS", Cell(m.sprList02.Sheets(0), 0, "taskStatus"))
+        Assert.Equal("진료|환자진료진행중", Cell(m.sprList02.Sheets(0), 0, "태스크유형") & "|" & Cell(m.sprList02.Sheets(0), 0, "태스크상태"))
         Click(m, "cmdStatus02_Click")
         Assert.Equal("홍길동님은 이미 접수된 환자입니다.!!", MsgLog.Last())
         Assert.Equal("1", TestEnv.Scalar("SELECT COUNT(*) FROM jd WHERE jd_chart = @p0", Chart))

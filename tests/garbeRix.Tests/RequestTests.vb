@@ -99,10 +99,11 @@ Public Class RequestTests
         Assert.Equal(1, f.sprList.Sheets(0).RowCount)
         Assert.Equal(Format(Now, "yyyy-MM-dd"), Cell(f.sprList, 0, "진료일자"))
 
-        f.dtpEymd.Value = Now.AddDays(-40)
+        Dim otherDay = If(Now.Day = 1, Now.AddDays(1), Now.AddDays(-1))    ' a day of this month without a visit
+        f.dtpSymd.Value = otherDay : f.dtpEymd.Value = otherDay
         TestEnv.CallPrivate(f, "cmdSeek_Click", Nothing, EventArgs.Empty)
         Assert.Equal(0, f.sprList.Sheets(0).RowCount)
-        f.dtpEymd.Value = Now
+        f.dtpSymd.Value = Now.AddDays(-1) : f.dtpEymd.Value = Now
         TestEnv.CallPrivate(f, "cmdSeek_Click", Nothing, EventArgs.Empty)
         TestEnv.CallPrivate(f, "sprList_CellClick", f.sprList, New CellClickEventArgs(0, 0))
 
@@ -205,9 +206,13 @@ Public Class RequestTests
         Dim hub = "1.2.410.100110.10.21111111"
         Assert.Equal(hub, Cell(f.sprHospital, 1, "OID"))
         Assert.True(f.cmbStatus.Enabled)          ' the hub takes part in the review agency's referral scheme
+        Dim sv = f.sprHospital.Sheets(0), doctorCol = sv.Columns("담당의사").Index
+        sv.Cells(1, doctorCol).Value = CType(sv.Cells(1, doctorCol).CellType, CellType.ComboBoxCellType).Items.First(Function(i) i.StartsWith("이서울"))
+        TestEnv.CallPrivate(f, "sprHospital_ComboCloseUp", f.sprHospital, New EditorNotifyEventArgs(1, doctorCol))
+        Assert.Equal({"20001", "0100 내과", "내과"}, {Cell(f.sprHospital, 1, "면허번호"), Cell(f.sprHospital, 1, "과목"), Cell(f.sprHospital, 1, "과목명")})
         Dim history = Val(TestEnv.Scalar("SELECT COUNT(*) FROM tb_hie_list WHERE Chart = '00000001'"))
 
-        Send(f)
+        Assert.Empty(Send(f))                     ' the recipient's doctor is named
 
         Assert.Contains("진료의뢰서를 전송하였습니다.!!", MsgLog)
         Dim got = Received(hub).Single()
@@ -218,6 +223,8 @@ Public Class RequestTests
                      TestEnv.Scalar("SELECT CONCAT_WS(' ', documentType, Ymd, inUser) FROM tb_hie_list WHERE Chart = '00000001' ORDER BY Auto DESC LIMIT 1"))
         Dim xml = IO.File.ReadAllText(IO.Path.Combine(ezHIE.GLOBAL.HIEUtil.ExchangeFolder, "documents", "1.cda.xml"))
         Assert.True(xml.Contains("<Code>1000011</Code>") And xml.Contains("<MajorComponentCode>N02BE01</MajorComponentCode>"))   ' KOSTOM and ATC codes
+        Dim doc = CType(New Xml.Serialization.XmlSerializer(GetType(ezHIE.GLOBAL.Model.CDA.CUS.CDAObject)).Deserialize(New IO.StringReader(xml)), ezHIE.GLOBAL.Model.CDA.CUS.CDAObject)
+        Assert.Equal({"이서울", "0100", "1일3회식후30분"}, {doc.InformationRecipient(0).DoctorName, doc.InformationRecipient(0).DepartmentCode, doc.Medications(0).Usage})
         Assert.Equal("N " & Format(Now, "yyyyMMdd") & "0001 " & got.uniqueID & " 박판독",
                      TestEnv.Scalar("SELECT CONCAT_WS(' ', C_TR_YN, C_ACC_NUM, C_REFERRAL_UID, C_READ_DOCTOR_NM) FROM tb_hie_queue WHERE C_KOS_UID = @p0 ORDER BY C_HIE_QUEUE_NO DESC LIMIT 1", got.kosInstanceUidArray(0)))
     End Sub
@@ -259,9 +266,11 @@ Public Class RequestTests
         Dim f = Filled("2")
         Assert.Equal("진료회송서", f.lblTitle.Text)
         Assert.True(f.cmbStatus.Enabled)          ' the hub takes part in the review agency's return scheme
-        f.chkAuto.Checked = False
+        f.chkAuto.Checked = True                  ' a care summary goes out after it by itself
         Send(f)
-        Assert.Equal("18761-7", Received("1.2.410.100110.10.21111111").Single().docType)
+        Assert.Equal("18761-7", Received("1.2.410.100110.10.21111111").First().docType)
+        Assert.Equal("1.2.410.100110.40.2.1.4,1.2.410.100110.40.2.1.2",
+                     TestEnv.Scalar("SELECT GROUP_CONCAT(documentType ORDER BY Auto DESC) FROM (SELECT documentType, Auto FROM tb_hie_list WHERE Chart = '00000001' ORDER BY Auto DESC LIMIT 2) t"))
 
         f = Filled("4")
         Assert.Equal(1, f.sprHospital.Sheets(0).RowCount)
