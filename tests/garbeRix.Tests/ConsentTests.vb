@@ -19,37 +19,6 @@ Public Class ConsentTests
         TestEnv.Exec("UPDATE wj SET wj_tel = '02-123-4567' WHERE wj_chart = '00000001'")
     End Sub
 
-    ' Runs start; once a form that match accepts shows, act works it (closed after if still open). A dialog
-    ' that never shows fails the test, its box closed after 10 s.
-    Private Shared Sub OnShown(match As Func(Of Form, Boolean), start As Action, act As Action(Of Form))
-        Dim failure As Exception = Nothing, done As Boolean, ticks As Integer
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Visible AndAlso match(x))
-                               ticks += 1
-                               If f Is Nothing AndAlso ticks > 100 Then
-                                   t.Stop()
-                                   For Each o In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Modal).ToList() : o.Enabled = True : o.Close() : Next
-                               End If
-                               If done OrElse f Is Nothing Then Return
-                               done = True : t.Stop()
-                               Try
-                                   act(f)
-                               Catch ex As Exception
-                                   failure = ex
-                               End Try
-                               If Not f.IsDisposed AndAlso f.Visible Then f.Enabled = True : f.Close()
-                           End Sub
-        t.Start()
-        Try
-            start()
-        Finally
-            t.Stop() : t.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw failure
-        Assert.True(done, "no dialog: " & String.Join("|", MsgLog))
-    End Sub
-
     ' The start's sign-in check, then the main screen with the patient on the sent tab (where 기타서식 is).
     Private Shared Function MainScreen(Optional chart As String = "00000001") As frmHIEManagement
         userCheck()

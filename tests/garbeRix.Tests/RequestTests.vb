@@ -73,23 +73,7 @@ Public Class RequestTests
 
     ' Runs open, which shows a modal T, and acts on T once it is shown.
     Private Sub OnDialog(Of T As Form)(open As Action, act As Action(Of T))
-        Dim failure As Exception = Nothing
-        Dim tm As New Timer With {.Interval = 100}
-        AddHandler tm.Tick, Sub()
-                                Dim d = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible)
-                                If d Is Nothing Then Return
-                                tm.Stop()
-                                Try
-                                    act(d)
-                                Catch ex As Exception
-                                    failure = ex
-                                End Try
-                                If Not d.IsDisposed Then d.Close()
-                            End Sub
-        tm.Start()
-        open()
-        tm.Dispose()
-        If failure IsNot Nothing Then Throw failure
+        OnShown(Function(x) TypeOf x Is T, open, Sub(x) act(CType(x, T)))
     End Sub
 
     <Fact>
