@@ -292,8 +292,12 @@ Partial Public Class frmHIERequest
 
         If e.Column = 0 And e.Row = 1 Then
             Dim seekInstitutionName As String = ""
+            Dim previousOID As String = sprHospital.Sheets(0).Cells(1, sprHospital.Sheets(0).Columns("OID").Index).Value
 
+            ' A double-click pick writes row 1 without setting returnTrue, so the OID cell tells a new pick.
             hospitalShow(institutionOID, seekInstitutionName)
+            institutionOID = sprHospital.Sheets(0).Cells(1, sprHospital.Sheets(0).Columns("OID").Index).Value
+            If institutionOID <> previousOID Then hospitalInfoLoad(institutionOID)
             Exit Sub
         End If
 

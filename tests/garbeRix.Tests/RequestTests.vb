@@ -155,7 +155,8 @@ Public Class RequestTests
                 TestEnv.CallPrivate(h, "sprHospital_CellDoubleClick", h.sprHospital, New CellClickEventArgs(h.sprHospital.Sheets(0).ActiveRowIndex, 1))
             End Sub)
         Assert.True(Usable(f))
-        Assert.Equal({"샘플종합병원", "1.2.410.100110.10.22222222", "22222222"}, {Cell(f.sprHospital, 1, "병원이름"), Cell(f.sprHospital, 1, "OID"), Cell(f.sprHospital, 1, "요양기호")})
+        Assert.Equal({"샘플종합병원", "1.2.410.100110.10.22222222", "22222222"}, {Trim(Strings.Left(Cell(f.sprHospital, 1, "병원이름"), 50)), Cell(f.sprHospital, 1, "OID"), Cell(f.sprHospital, 1, "요양기호")})
+        Assert.Equal({"최종합 30001 0100 내과"}, CType(sv.Cells(1, sv.Columns("담당의사").Index).CellType, CellType.ComboBoxCellType).Items)     ' its own staff, not 샘플연합병원's
         Assert.Equal("서울특별시 강남구 테헤란로 200", Trim(Cell(f.sprHospital, 1, "병원주소(기본)") & " " & Cell(f.sprHospital, 1, "병원주소(상세)")))
     End Sub
 
