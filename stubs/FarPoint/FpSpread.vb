@@ -45,7 +45,7 @@ Namespace FarPoint.Win.Spread
 
         Private WithEvents grid As New DataGridView()
         Private WithEvents editor As ComboBox
-        Private initCount, active As Integer, syncing, clicking As Boolean
+        Private initCount, active As Integer, syncing, clicking As Boolean, arrowCell As New Point(-1, -1)
         Private _hPolicy, _vPolicy As ScrollBarPolicy
         Public ReadOnly Property Sheets As SheetViewCollection
         Public ReadOnly Property HorizontalScrollBar As New SpreadScrollBar()
@@ -287,7 +287,7 @@ Namespace FarPoint.Win.Spread
         End Sub
 
         ' A click makes the cell active and raises CellClick; on a button cell also ButtonClicked, on a
-        ' check cell it ticks or unticks, on a combo cell it opens the list.
+        ' check cell it ticks or unticks, on a combo cell's drop-down button it opens the list.
         Private Sub grid_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grid.CellClick
             If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse ActiveSheet Is Nothing Then Return
             Dim s = ActiveSheet
@@ -300,20 +300,24 @@ Namespace FarPoint.Win.Spread
                 Dim cell = s.Cells(e.RowIndex, e.ColumnIndex)
                 cell.Value = Not CBool(t.ToGrid(cell.Value))
             End If
-            If TypeOf t Is CT.ComboBoxCellType AndAlso Not grid(e.ColumnIndex, e.RowIndex).ReadOnly Then
+            If TypeOf t Is CT.ComboBoxCellType AndAlso Not grid(e.ColumnIndex, e.RowIndex).ReadOnly AndAlso arrowCell = New Point(e.ColumnIndex, e.RowIndex) Then
                 grid.CurrentCell = grid(e.ColumnIndex, e.RowIndex)
                 If grid.BeginEdit(True) AndAlso editor IsNot Nothing AndAlso editor.Visible Then editor.DroppedDown = True
             End If
         End Sub
 
-        ' A click on the current cell starts no typing there (the grid's own would take the second click of a
-        ' double-click); typing or F2 still does.
+        ' A click on the current cell starts no typing there, nor a combo's list off its drop-down button (the
+        ' grid's own would take the second click of a double-click); typing or F2 still does.
         Private Sub grid_CellBeginEdit(sender As Object, e As DataGridViewCellCancelEventArgs) Handles grid.CellBeginEdit
-            e.Cancel = clicking AndAlso TypeOf grid(e.ColumnIndex, e.RowIndex) Is DataGridViewTextBoxCell
+            Dim gc = grid(e.ColumnIndex, e.RowIndex)
+            e.Cancel = clicking AndAlso (TypeOf gc Is DataGridViewTextBoxCell OrElse (TypeOf gc Is DataGridViewComboBoxCell AndAlso arrowCell <> New Point(e.ColumnIndex, e.RowIndex)))
         End Sub
 
+        ' The cell whose drop-down button, at its right edge, the mouse went down on (-1, -1 when none).
         Private Sub grid_MouseDown(sender As Object, e As MouseEventArgs) Handles grid.MouseDown
             clicking = True
+            Dim hit = grid.HitTest(e.X, e.Y), b = grid.GetCellDisplayRectangle(hit.ColumnIndex, hit.RowIndex, False)
+            arrowCell = If(hit.Type = DataGridViewHitTestType.Cell AndAlso e.X >= b.Right - SystemInformation.VerticalScrollBarWidth, New Point(hit.ColumnIndex, hit.RowIndex), New Point(-1, -1))
         End Sub
 
         Private Sub grid_MouseUp(sender As Object, e As MouseEventArgs) Handles grid.MouseUp
@@ -375,6 +379,7 @@ Namespace FarPoint.Win.Spread
             Dim t = TryCast(ActiveSheet.Cells(grid.CurrentCell.RowIndex, grid.CurrentCell.ColumnIndex).Shown, CT.ComboBoxCellType)
             If editor IsNot Nothing AndAlso t IsNot Nothing Then editor.DropDownWidth = Math.Max(editor.Width, t.ListWidth)
             If editor IsNot Nothing Then editor.DropDownStyle = If(t IsNot Nothing AndAlso t.Editable, ComboBoxStyle.DropDown, ComboBoxStyle.DropDownList)
+            If editor IsNot Nothing Then editor.SelectAll()
         End Sub
 
         ' Text typed into an editable combo becomes one of the grid cell's items, so that it goes into the sheet's cell.

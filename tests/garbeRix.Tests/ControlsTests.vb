@@ -48,8 +48,10 @@ Public Class ControlsTests
                                Next
                            End Sub
         Try
-            Click(r.sprHospital, "OnCellClick", sv.Columns("과목").Index, 1)
-            Dim cb = CType(CType(r.sprHospital.Controls(0), DataGridView).EditingControl, ComboBox)
+            ' A click on the 과목 cell's drop-down button opens its list.
+            Dim g = CType(r.sprHospital.Controls(0), DataGridView), b = g.GetCellDisplayRectangle(sv.Columns("과목").Index, 1, False)
+            TestEnv.Mouse(g, New Drawing.Point(b.Right - 3, b.Y + 3), "OnMouseDown", "OnMouseUp")
+            Dim cb = CType(g.EditingControl, ComboBox)
             cb.SelectedIndex = 1
             cb.DroppedDown = False
             Assert.Equal("0400 외과", sv.Cells(1, sv.Columns("과목").Index).Value)

@@ -110,10 +110,8 @@ Public Class RequestTests
         f.tabSeek.SelectedTab = f.tabSeek.Tabs("STI_Left04")
         Dim g = CType(f.sprSeek04.Controls(0), DataGridView)
         Dim at = g.GetCellDisplayRectangle(g.CurrentCell.ColumnIndex, 0, False).Location + New Drawing.Size(3, 3)
-        Cursor.Position = g.PointToScreen(at)
         For Each name In {"OnMouseDown", "OnMouseUp", "OnMouseDown", "OnDoubleClick", "OnMouseUp"}
-            Dim m = GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
-            m.Invoke(g, {If(name = "OnDoubleClick", EventArgs.Empty, New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))})
+            TestEnv.Mouse(g, at, name)
             Assert.False(g.IsCurrentCellInEditMode)
         Next
         Assert.Equal(1, f.sprXray.Sheets(0).RowCount)

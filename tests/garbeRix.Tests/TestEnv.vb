@@ -50,6 +50,15 @@ Public Module TestEnv
         Return m.Invoke(target, args)
     End Function
 
+    ''' <summary>Sends a user's mouse steps (OnMouseDown, OnMouseUp, OnDoubleClick) to a grid at a point of it.</summary>
+    Public Sub Mouse(g As DataGridView, at As Drawing.Point, ParamArray steps() As String)
+        Cursor.Position = g.PointToScreen(at)
+        For Each name In steps
+            Dim m = GetType(DataGridView).GetMethod(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic)
+            m.Invoke(g, {If(name = "OnDoubleClick", EventArgs.Empty, New MouseEventArgs(MouseButtons.Left, 1, at.X, at.Y, 0))})
+        Next
+    End Sub
+
     ''' <summary>
     ''' Runs an action while a timer closes any modal box the code opens with MsgBox/MessageBox,
     ''' and returns the texts of the boxes closed.
