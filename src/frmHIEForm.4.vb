@@ -130,7 +130,9 @@ Partial Public Class frmHIEForm
         ' dialog has closed.
         If Not File.Exists(imageUrls) Then Exit Sub
         Dim fs As New System.IO.FileStream(imageUrls, IO.FileMode.Open, IO.FileAccess.Read)
-        imgSign.Image = Image.FromStream(fs)
+        Using tmpImage As Image = Image.FromStream(fs)
+            imgSign.Image = New Bitmap(tmpImage)
+        End Using
         imgSign.Tag = imageUrls
 
         fs.Close()
@@ -274,9 +276,8 @@ Partial Public Class frmHIEForm
 
         i = 0
         For Each dr In Db.Rows
-            ' The number of items is capped at the sheet's row count, and any slots left over stay
-            ' empty.
-            If sp.RowCount = i Then Exit For
+            ' The number of items is capped at the number of returned rows.
+            If i > UBound(list) Then Exit For
 
             list(i) = Trim(dr("doctor_kwamok") & "") & Trim(dr("doctor_skwamok") & "") & " " & Trim(dr("br_myung") & "")
             i += 1
