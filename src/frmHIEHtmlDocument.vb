@@ -6,8 +6,10 @@ Public Class frmHIEHtmlDocument
         Dim oWebBrowser = Me.webbrowserCDA
         oWebBrowser.BringToFront()
         oWebBrowser.Navigate("about:blank")
-        oWebBrowser.Document.Write(String.Empty)
-        oWebBrowser.Document.Write(htmlStr)
+        If oWebBrowser.Document IsNot Nothing Then
+            oWebBrowser.Document.Write(String.Empty)
+            oWebBrowser.Document.Write(htmlStr)
+        End If
         ' Setting DocumentText starts a fresh load of htmlStr that replaces what Write added.
         oWebBrowser.DocumentText = htmlStr
 
