@@ -54,7 +54,7 @@ Partial Public Class frmHIEManagement
         Dim sArray() As String
 
         sArray = Split(nStr, "|")
-        If UBound(sArray) < 0 Then
+        If UBound(sArray) < 3 Then
             Return ""
         End If
 
@@ -67,7 +67,7 @@ Partial Public Class frmHIEManagement
         Dim sArray() As String
 
         sArray = Split(nStr, "^")
-        If UBound(sArray) < 0 Then
+        If UBound(sArray) < 9 Then
             Return ""
         End If
 
@@ -81,7 +81,7 @@ Partial Public Class frmHIEManagement
         Dim sArray() As String
 
         sArray = Split(nStr, "^")
-        If UBound(sArray) < 0 Then
+        If UBound(sArray) < 22 Then
             Return ""
         End If
 
