@@ -100,6 +100,7 @@ Partial Public Class frmHIEManagement
         If UBound(waParam) < 0 Then Exit Sub
 
         sv = sprLaboratory.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
 
         For ii As Integer = 0 To UBound(waParam)
             mdlOj = waParam(ii)
@@ -115,6 +116,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("참고치").Index).Value = mdlOj.Reference
             sv.Cells(nRow, sv.Columns("전산코드").Index).Value = mdlOj.EntryCode
             sv.Cells(nRow, sv.Columns("구분02").Index).Value = mdlOj.TestCode
+            nRow = nRow + 1
 
         Next
 
@@ -137,6 +139,7 @@ Partial Public Class frmHIEManagement
         If UBound(waParam) < 0 Then Exit Sub
 
         sv = sprProcedure.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
 
         For ii As Integer = 0 To UBound(waParam)
             mdlOj = waParam(ii)
@@ -147,6 +150,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("수술후진단명").Index).Value = mdlOj.PostDiagnosisName
             sv.Cells(nRow, sv.Columns("마취종류").Index).Value = mdlOj.Anesthesia
             sv.Cells(nRow, sv.Columns("응급처치사항").Index).Value = mdlOj.Text
+            nRow = nRow + 1
         Next
 
         sv = Nothing
@@ -168,6 +172,7 @@ Partial Public Class frmHIEManagement
         If UBound(waParam) < 0 Then Exit Sub
 
         sv = sprAllergy.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
 
         For ii As Integer = 0 To UBound(waParam)
             mdlOj = waParam(ii)
@@ -180,6 +185,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("약품명").Index).Value = mdlOj.MedicationName
             ' This column name contains a space and must match the grid column exactly.
             sv.Cells(nRow, sv.Columns("의약품 부작용 증상").Index).Value = mdlOj.AdverseReaction
+            nRow = nRow + 1
         Next
         sv = Nothing
     End Sub
@@ -199,6 +205,7 @@ Partial Public Class frmHIEManagement
         If UBound(waParam) < 0 Then Exit Sub
 
         sv = sprImmunization.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
 
         For ii As Integer = 0 To UBound(waParam)
 
@@ -208,6 +215,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("예방접종명칭").Index).Value = mdlOj.ImmunizationName
             sv.Cells(nRow, sv.Columns("백신명").Index).Value = mdlOj.VaccineName
             sv.Cells(nRow, sv.Columns("접종차수").Index).Value = mdlOj.RepeatNumber
+            nRow = nRow + 1
         Next
         sv = Nothing
     End Sub
@@ -227,6 +235,7 @@ Partial Public Class frmHIEManagement
         ' other sections.
         If UBound(waParam) < 0 Then Exit Sub
         sv = sprVitalSign.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
         For ii As Integer = 0 To UBound(waParam)
 
             mdlOj = waParam(ii)
@@ -234,8 +243,8 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("측정일자").Index).Value = Format(mdlOj.Date, "0000-00-00")
             sv.Cells(nRow, sv.Columns("키").Index).Value = mdlOj.Height
             sv.Cells(nRow, sv.Columns("몸무게").Index).Value = mdlOj.Weight
-            sv.Cells(nRow, sv.Columns("혈압(고)").Index).Value = mdlOj.BP_Diastolic
-            sv.Cells(nRow, sv.Columns("혈압(저)").Index).Value = mdlOj.BP_Systolic
+            sv.Cells(nRow, sv.Columns("혈압(고)").Index).Value = mdlOj.BP_Systolic
+            sv.Cells(nRow, sv.Columns("혈압(저)").Index).Value = mdlOj.BP_Diastolic
             sv.Cells(nRow, sv.Columns("체온").Index).Value = mdlOj.BodyTemperature
             ' The column names here contain spaces, slashes and parentheses, and each must match
             ' the grid column exactly.
@@ -243,6 +252,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("환자의식상태").Index).Value = mdlOj.MentalStatus
             sv.Cells(nRow, sv.Columns("심박수").Index).Value = mdlOj.HeartRate
             sv.Cells(nRow, sv.Columns("기타").Index).Value = mdlOj.ETC
+            nRow = nRow + 1
 
         Next
         sv = Nothing
@@ -265,6 +275,7 @@ Partial Public Class frmHIEManagement
         If UBound(waParam) < 0 Then Exit Sub
 
         sv = sprInfection.Sheets(0)
+        sv.RowCount = UBound(waParam) + 1
 
         For ii As Integer = 0 To UBound(waParam)
             mdlOj = waParam(ii)
@@ -279,6 +290,7 @@ Partial Public Class frmHIEManagement
             sv.Cells(nRow, sv.Columns("확진검사결과").Index).Value = mdlOj.TestResult
             sv.Cells(nRow, sv.Columns("입원여부").Index).Value = mdlOj.AdmissionYN
             sv.Cells(nRow, sv.Columns("추정감염지역").Index).Value = mdlOj.SuspectedArea
+            nRow = nRow + 1
         Next
         sv = Nothing
 
