@@ -127,6 +127,7 @@ Partial Public Class frmHIERequest
                 Me.STI_Left03.Visible = False
                 Me.STI_Left04.Visible = False
                 Me.sprHospital.Sheets(0).RowCount = 1
+                jinryokirokyoyak = True
                 Me.pnlRight02B.Visible = False
                 Me.chkAuto.Visible = False
                 Me.lblTitle.Width = 240
