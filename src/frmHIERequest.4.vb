@@ -169,8 +169,8 @@ Partial Public Class frmHIERequest
 
             ovsR.Height = Trim(.Cells(Row, .Columns("키").Index).Value)
             ovsR.Weight = Trim(.Cells(Row, .Columns("몸무게").Index).Value)
-            ovsR.BP_Diastolic = Trim(.Cells(Row, .Columns("혈압(고)").Index).Value)
-            ovsR.BP_Systolic = Trim(.Cells(Row, .Columns("혈압(저)").Index).Value)
+            ovsR.BP_Systolic = Trim(.Cells(Row, .Columns("혈압(고)").Index).Value)
+            ovsR.BP_Diastolic = Trim(.Cells(Row, .Columns("혈압(저)").Index).Value)
             ovsR.bodyTemperature = Trim(.Cells(Row, .Columns("체온").Index).Value)
             ' The first character is the code, and the label starts at character 3.
             ovsR.Distinction = Trim(Strings.Left(.Cells(Row, .Columns("구별").Index).Value, 1))

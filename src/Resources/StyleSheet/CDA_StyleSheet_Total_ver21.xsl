@@ -147,7 +147,7 @@
             <xsl:for-each select="VitalSigns/VitalSignsObject">
               <tr><td><xsl:call-template name="date"><xsl:with-param name="d" select="Date"/></xsl:call-template></td>
                   <td><xsl:value-of select="Height"/></td><td><xsl:value-of select="Weight"/></td>
-                  <td><xsl:value-of select="BP_Diastolic"/></td><td><xsl:value-of select="BP_Systolic"/></td>
+                  <td><xsl:value-of select="BP_Systolic"/></td><td><xsl:value-of select="BP_Diastolic"/></td>
                   <td><xsl:value-of select="BodyTemperature"/></td><td><xsl:value-of select="DistinctionString"/></td>
                   <td><xsl:value-of select="MentalStatus"/></td><td><xsl:value-of select="HeartRate"/></td>
                   <td><xsl:value-of select="ETC"/></td></tr>

@@ -122,7 +122,7 @@
       <xsl:when test="$n='ImmunizationName'">예방접종명</xsl:when><xsl:when test="$n='ImmunizationCode'">접종코드</xsl:when>
       <xsl:when test="$n='VaccineName'">백신명</xsl:when>
       <xsl:when test="$n='Height'">키</xsl:when><xsl:when test="$n='Weight'">몸무게</xsl:when>
-      <xsl:when test="$n='BP_Diastolic'">혈압(고)</xsl:when><xsl:when test="$n='BP_Systolic'">혈압(저)</xsl:when>
+      <xsl:when test="$n='BP_Systolic'">혈압(고)</xsl:when><xsl:when test="$n='BP_Diastolic'">혈압(저)</xsl:when>
       <xsl:when test="$n='BodyTemperature'">체온</xsl:when><xsl:when test="$n='DistinctionString'">처치 전/후</xsl:when>
       <xsl:when test="$n='MentalStatus'">의식상태</xsl:when><xsl:when test="$n='HeartRate'">심박수</xsl:when>
       <xsl:when test="$n='ETC'">기타</xsl:when>
