@@ -103,7 +103,7 @@ Partial Public Class frmHIERequest
 
         Dim kk As Integer = -1
         Dim kostoms() As KostomObject
-        ReDim Preserve kostoms(0)
+        ReDim Preserve kostoms(-1)
         For k As Integer = 0 To UBound(respKostom)
             If UCase(Replace(respKostom(k).KcdCode, ".", "")) = UCase(oskR.skCode) Then
                 kk += 1
@@ -571,9 +571,11 @@ Partial Public Class frmHIERequest
 
                 .Title = "File Open"
                 .Filter = "모든파일 | *.*"
-                ' The dialog result is not checked. The existence test below is what decides
-                ' whether a path is returned.
-                .ShowDialog()
+                ' A cancelled dialog returns an empty path. Otherwise the existence test below
+                ' decides whether a path is returned.
+                If .ShowDialog() <> DialogResult.OK Then
+                    Return ""
+                End If
 
                 fileName = .FileName
 
