@@ -257,7 +257,7 @@ Partial Class frmHIERequest
         Me.sprLab_Sheet1.Columns.Get(6).Width = 92.0!
         Me.sprLab_Sheet1.Columns.Get(7).HorizontalAlignment = FarPoint.Win.Spread.CellHorizontalAlignment.Center
         Me.sprLab_Sheet1.Columns.Get(7).Label = "구분"
-        Me.sprLab_Sheet1.Columns.Get(7).Tag = "구분"
+        Me.sprLab_Sheet1.Columns.Get(7).Tag = "구분02"
         Me.sprLab_Sheet1.Columns.Get(7).VerticalAlignment = FarPoint.Win.Spread.CellVerticalAlignment.Center
         Me.sprLab_Sheet1.Columns.Get(7).Width = 54.0!
         Me.sprLab_Sheet1.DefaultStyle.BackColor = System.Drawing.Color.Empty

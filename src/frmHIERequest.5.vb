@@ -206,7 +206,7 @@ Partial Public Class frmHIERequest
             labR.Result = Trim(.Cells(Row, .Columns("검사결과").Index).Value)
             labR.Reference = Trim(.Cells(Row, .Columns("참고치").Index).Value)
             labR.yCode = Trim(.Cells(Row, .Columns("전산코드").Index).Value)
-            labR.labIndex = Trim(.Cells(Row, .Columns("구분").Index).Value)
+            labR.labIndex = Trim(.Cells(Row, .Columns("구분02").Index).Value)
 
         End With
 

@@ -395,7 +395,7 @@ Partial Public Class frmHIERequest
             .Cells(Row, .Columns("검사결과").Index).Value = labR.Result
             .Cells(Row, .Columns("참고치").Index).Value = labR.Reference
             .Cells(Row, .Columns("전산코드").Index).Value = labR.yCode
-            .Cells(Row, .Columns("구분").Index).Value = labR.labIndex
+            .Cells(Row, .Columns("구분02").Index).Value = labR.labIndex
         End With
 
         labSpreadInsert = True
