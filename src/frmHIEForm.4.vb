@@ -209,6 +209,7 @@ Partial Public Class frmHIEForm
                 institutionName = frm.seekInstitutionName
             End If
         End If
+        frm.Dispose()
 
         frm = Nothing
 

@@ -341,6 +341,7 @@ Partial Public Class frmHIERequest
                 End If
             End If
         End With
+        frmMedical.Dispose()
 
         hospitalShow = returnBoolean
     End Function
