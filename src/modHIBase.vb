@@ -558,7 +558,7 @@ Module modHIBase
             For nRow = 0 To .RowCount - 1
                 ' Contains makes this a case-sensitive substring match and the loop stops at the
                 ' first hit. For example "12" finds a row holding "A123".
-                If Trim(.Cells(nRow, .Columns(col).Index).value.ToString.Contains(Trim(seekcode))) Then
+                If Trim((.Cells(nRow, .Columns(col).Index).value & "").Contains(Trim(seekcode))) Then
                     Bfind = True
                     firRow = nRow
                     Exit For
