@@ -523,7 +523,7 @@ Partial Public Class frmHIERequest
         Return True
     End Function
 
-    Private Sub opRecordClear(ByVal opR As operationRecord)
+    Private Sub opRecordClear(ByRef opR As operationRecord)
         With opR
             .Ymd = ""
             .opCode = ""
@@ -533,7 +533,7 @@ Partial Public Class frmHIERequest
         End With
     End Sub
 
-    Private Sub ayRecordClear(ByVal ayR As allergyRecord)
+    Private Sub ayRecordClear(ByRef ayR As allergyRecord)
         With ayR
             .Ymd = ""
             .allergyTypeCode = ""

@@ -105,7 +105,7 @@ Module modHIEStructure
         Dim C_UPDATED As String
     End Structure
 
-    Public Sub hpRecordClear(ByVal hpR As hiePACSRecord)
+    Public Sub hpRecordClear(ByRef hpR As hiePACSRecord)
         hpR.C_MPI = ""
         hpR.C_ACC_NUM = ""
         hpR.C_REFERRAL_UID = ""
@@ -120,7 +120,7 @@ Module modHIEStructure
         hpR.C_UPDATED = ""
     End Sub
 
-    Public Sub hupRecordClear(ByVal hupR As HIE_QUEUE_Record)
+    Public Sub hupRecordClear(ByRef hupR As HIE_QUEUE_Record)
         hupR.C_HIE_QUEUE_NO = 0
         ' The reset default for C_TR_YN is "N" here too.
         hupR.C_TR_YN = "N"
@@ -182,7 +182,7 @@ Module modHIEStructure
 
     End Structure
 
-    Public Sub hdnRecordClear(ByVal hdnR As HIE_FETCH_Record)
+    Public Sub hdnRecordClear(ByRef hdnR As HIE_FETCH_Record)
 
         hdnR.C_HIE_FETCH_NO = 0
         ' The reset default for C_TR_YN is "N" here as well.
@@ -315,7 +315,7 @@ Module modHIEStructure
         Dim type As String
     End Structure
 
-    Public Sub attRecordClear(ByVal attR As attachmentRecord)
+    Public Sub attRecordClear(ByRef attR As attachmentRecord)
         attR.attachmentID = ""
         attR.notificationID = ""
         attR.Title = ""
@@ -348,7 +348,7 @@ Module modHIEStructure
         Dim Etc3 As String
     End Structure
 
-    Public Sub hlRecordClear(ByVal hlR As hieListRecord)
+    Public Sub hlRecordClear(ByRef hlR As hieListRecord)
         hlR.Auto = 0
         hlR.Ymd = ""
         hlR.documentType = ""
@@ -383,7 +383,7 @@ Module modHIEStructure
         Dim doctorName As String
     End Structure
 
-    Public Sub jinryoRecordClear(ByVal jrR As jinryoRecord)
+    Public Sub jinryoRecordClear(ByRef jrR As jinryoRecord)
         jrR.Auto = 0
         jrR.Saup = ""
         jrR.Weibgu = ""
@@ -417,7 +417,7 @@ Module modHIEStructure
         Dim Danwi As String
     End Structure
 
-    Public Sub naeyorkRecordClear(ByVal nyR As naeyorkRecord)
+    Public Sub naeyorkRecordClear(ByRef nyR As naeyorkRecord)
         nyR.ysCode = ""
         nyR.ysName = ""
         nyR.Ilto = 0
@@ -449,7 +449,7 @@ Module modHIEStructure
         Dim Ymd As String
     End Structure
 
-    Public Sub skRecordClear(ByVal skR As skRecord)
+    Public Sub skRecordClear(ByRef skR As skRecord)
         skR.Row = 0
         skR.skCode = ""
         skR.skKostomCode = ""
@@ -482,7 +482,7 @@ Module modHIEStructure
 
     End Structure
 
-    Public Sub labRecordClear(ByVal labR As labRecord)
+    Public Sub labRecordClear(ByRef labR As labRecord)
         labR.ysCode = ""
         labR.ysName = ""
         labR.subCode = ""
@@ -525,7 +525,7 @@ Module modHIEStructure
         Dim isEmergencyYn As String
     End Structure
 
-    Public Sub hinfoRecordClear(ByVal hinfoR As hospitalInfoRecord)
+    Public Sub hinfoRecordClear(ByRef hinfoR As hospitalInfoRecord)
         hinfoR.OID = ""
         hinfoR.classCode = ""
         hinfoR.ClassName = ""
@@ -555,7 +555,7 @@ Module modHIEStructure
         Dim inDate As String
     End Structure
 
-    Public Sub hstaffRecordClear(ByVal hstaffR As hospitalStaffRecord)
+    Public Sub hstaffRecordClear(ByRef hstaffR As hospitalStaffRecord)
         hstaffR.Name = ""
         hstaffR.License = ""
         hstaffR.deptCode = ""
@@ -576,7 +576,7 @@ Module modHIEStructure
         Dim testCode As String
     End Structure
 
-    Public Sub irRecordClear(ByVal irR As imageReadingRecord)
+    Public Sub irRecordClear(ByRef irR As imageReadingRecord)
         irR.performDate = ""
         irR.readingDate = ""
         irR.doctorName = ""
@@ -597,7 +597,7 @@ Module modHIEStructure
         Dim repeatNumber As String
     End Structure
 
-    Public Sub immRecordClear(ByVal immR As immunizationRecord)
+    Public Sub immRecordClear(ByRef immR As immunizationRecord)
         immR.Dates = ""
         immR.immunizationName = ""
         immR.immunizationCode = ""
@@ -620,7 +620,7 @@ Module modHIEStructure
         Dim Etc As String
     End Structure
 
-    Public Sub vsRecordClear(ByVal vsR As vitalSignRecord)
+    Public Sub vsRecordClear(ByRef vsR As vitalSignRecord)
         vsR.Dates = ""
         vsR.Height = ""
         vsR.Weight = ""
@@ -630,6 +630,7 @@ Module modHIEStructure
         vsR.Distinction = ""
         vsR.distinctionString = ""
         vsR.awarenessCondition = "" '2024.06 가용정보항목추가
+        vsR.MentalStatus = ""
         vsR.heartRate = ""
         vsR.Etc = ""
     End Sub
@@ -646,7 +647,7 @@ Module modHIEStructure
         Dim suspectedArea As String
     End Structure
 
-    Public Sub ifRecordClear(ByVal ifR As infectionRecord)
+    Public Sub ifRecordClear(ByRef ifR As infectionRecord)
         ifR.onSetDate = ""
         ifR.diagnosisDate = ""
         ifR.infectionName = ""
@@ -679,7 +680,7 @@ Module modHIEStructure
         Dim tsiR() As taskStatusInfoRecord
     End Structure
 
-    Public Sub rsRecordClear(ByVal rsR As referralStatusRecord)
+    Public Sub rsRecordClear(ByRef rsR As referralStatusRecord)
         rsR.referralStatusID = ""
         rsR.referralStatusInstanceID = ""
         rsR.ReferralDocumentUniqueId = ""
@@ -719,7 +720,7 @@ Module modHIEStructure
         Dim Flag As String
     End Structure
 
-    Public Sub tsiRecordClear(ByVal tsiR As taskStatusInfoRecord)
+    Public Sub tsiRecordClear(ByRef tsiR As taskStatusInfoRecord)
         tsiR.taskID = ""
         tsiR.referralStatusID = ""
         tsiR.taskValue = ""
