@@ -1,6 +1,4 @@
 Imports System.IO
-Imports System.Xml.Serialization
-Imports ezHIE.GLOBAL.Model.CDA.CUS
 Imports FarPoint.Win.Spread
 Imports pelnodexModCommon.modCommon
 Imports garbeRix.modHIBase
@@ -35,15 +33,6 @@ Public Class ConsentTests
         Dim sent As Boolean
         OnShown(Function(f) TypeOf f Is frmHIEForm, Sub() sent = CBool(TestEnv.CallPrivate(m, "hieConsentShow", abolition)), Sub(f) act(CType(f, frmHIEForm)))
         Return sent
-    End Function
-
-    ' The documents the exchange holds, oldest first.
-    Private Shared Function Stored() As List(Of CDAObject)
-        Dim xs As New XmlSerializer(GetType(CDAObject))
-        Dim dir = Path.Combine(ezHIE.GLOBAL.HIEUtil.ExchangeFolder, "documents")
-        If Not Directory.Exists(dir) Then Return New List(Of CDAObject)
-        Return Directory.GetFiles(dir, "*.cda.xml").OrderBy(Function(f) CInt(Val(Path.GetFileName(f)))).
-            Select(Function(f) CType(xs.Deserialize(New StringReader(File.ReadAllText(f))), CDAObject)).ToList()
     End Function
 
     ' The sample patient registered as consenting (what a consent sent earlier leaves).

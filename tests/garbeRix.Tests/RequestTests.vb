@@ -119,6 +119,7 @@ Public Class RequestTests
         f.tabSeek.SelectedTab = f.tabSeek.Tabs("STI_Left03")
         TestEnv.CallPrivate(f, "전체이동ToolStripMenuItem_Click_1", Nothing, EventArgs.Empty)
         Assert.Equal(2, f.sprLab.Sheets(0).RowCount)
+        Assert.Equal({"검체", "01"}, {Cell(f.sprLab, 0, "구분"), Cell(f.sprLab, 0, "구분02")})   ' the kind's name shown, its code kept beside it
         TestEnv.CallPrivate(f, "모든내역이동ToolStripMenuItem_Click", Nothing, EventArgs.Empty)
         Assert.Equal({3, 1, 4, 2}, {f.sprSk, f.sprJy, f.sprLab, f.sprXray}.Select(Function(s) s.Sheets(0).RowCount))
         Assert.Equal("1일 3회 식후 30분", Cell(f.sprJy, 0, "용법"))
@@ -258,7 +259,13 @@ Public Class RequestTests
         f = Filled("4")
         Assert.Equal(1, f.sprHospital.Sheets(0).RowCount)
         f.cmbSmokingStatus.SelectedIndex = 3
+        Dim vs = f.sprVitalSign.Sheets(0)
+        vs.Cells(0, vs.Columns("측정일자").Index).Value = Format(Now, "yyyy-MM-dd")
+        vs.Cells(0, vs.Columns("혈압(고)").Index).Value = "130" : vs.Cells(0, vs.Columns("혈압(저)").Index).Value = "85"
         Send(f)
+        Dim sent = Stored().Last()
+        Assert.Equal({"130", "85"}, {sent.VitalSigns(0).BP_Systolic, sent.VitalSigns(0).BP_Diastolic})
+        Assert.NotEmpty(sent.LaboratoryTests(0).EntryName)             ' a lab row goes out as its kind (its code read from 구분02)
         Assert.Contains("진료기록요약지를 전송하였습니다.!!", MsgLog)
         Assert.Equal("1.2.410.100110.40.2.1.4", TestEnv.Scalar("SELECT documentType FROM tb_hie_list WHERE Chart = '00000001' ORDER BY Auto DESC LIMIT 1"))
     End Sub

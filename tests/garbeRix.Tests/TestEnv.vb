@@ -1,4 +1,6 @@
 Imports System.IO
+Imports System.Xml.Serialization
+Imports ezHIE.GLOBAL.Model.CDA.CUS
 Imports MySql.Data.MySqlClient
 Imports pelnodexModCommon.modCommon
 
@@ -21,6 +23,15 @@ Public Module TestEnv
         Directory.CreateDirectory(folder)
         ezHIE.GLOBAL.HIEUtil.ExchangeFolder = folder
     End Sub
+
+    ' The documents the exchange holds, oldest first.
+    Public Function Stored() As List(Of CDAObject)
+        Dim xs As New XmlSerializer(GetType(CDAObject))
+        Dim dir = Path.Combine(ezHIE.GLOBAL.HIEUtil.ExchangeFolder, "documents")
+        If Not Directory.Exists(dir) Then Return New List(Of CDAObject)
+        Return Directory.GetFiles(dir, "*.cda.xml").OrderBy(Function(f) CInt(Val(Path.GetFileName(f)))).
+            Select(Function(f) CType(xs.Deserialize(New StringReader(File.ReadAllText(f))), CDAObject)).ToList()
+    End Function
 
     ''' <summary>Runs SQL of the test's own on the main database, with @p0, @p1... values.</summary>
     Public Sub Exec(sql As String, ParamArray values() As Object)
