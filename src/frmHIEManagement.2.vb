@@ -420,7 +420,7 @@ Partial Public Class frmHIEManagement
 
         respModel = Nothing
 
-        Dim xxx As New ezHIE.GLOBAL.Model.COM.CPX.NotificationService.Notification_INOUT
+        Dim notification As New ezHIE.GLOBAL.Model.COM.CPX.NotificationService.Notification_INOUT
         transferMode = "SEND"
         ' Tab 1 lists received documents. Every other index asks for sent ones.
         If Index = 1 Then
@@ -442,12 +442,12 @@ Partial Public Class frmHIEManagement
         For svi As Integer = 0 To UBound(respModel)
             ' Each element must be a Notification_INOUT, or the cast throws. The element's index
             ' becomes its row in the grid.
-            xxx = CType(respModel(svi), ezHIE.GLOBAL.Model.COM.CPX.NotificationService.Notification_INOUT)
+            notification = CType(respModel(svi), ezHIE.GLOBAL.Model.COM.CPX.NotificationService.Notification_INOUT)
 
-            notificationResp = notificationRespLoading(xxx)
+            notificationResp = notificationRespLoading(notification)
             Call spreadInsert(Index, notificationResp, svi)
 
-            xxx = Nothing
+            notification = Nothing
         Next
 
         Return True
