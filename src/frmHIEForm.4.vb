@@ -110,7 +110,7 @@ Partial Public Class frmHIEForm
         imgSign.Image = Nothing
         imgSign.Tag = Nothing
 
-        Dim signImagePath As String = CType(BasePath & "\tmp\hiesign.jpg", String)
+        Dim signImagePath As String = BasePath & "\tmp\hiesign.jpg"
 
         If File.Exists(signImagePath) Then
             File.Delete(signImagePath)
