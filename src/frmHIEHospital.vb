@@ -107,10 +107,10 @@ Public Class frmHIEHospital
                 .Items.Clear()
                 .Items.Add("전체")
 
-                arrList = Split(sList, Chr(13))
+                arrList = Split(sList, vbCr)
 
                 For i = 0 To UBound(arrList)
-                    arrFormLis = Split(arrList(i), Chr(9))
+                    arrFormLis = Split(arrList(i), vbTab)
 
                     ' Lines with fewer than two tab-separated fields are skipped, such as an empty
                     ' piece after a trailing carriage return.

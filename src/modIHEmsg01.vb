@@ -128,9 +128,9 @@ Module modIHEmsg01
     '=======================================================================================================================================================================
     Public Function getStrongPointList(strongPointOID As String, ByRef pointList As String) As Boolean
         '=======================================================================================================================================================================
-        '거점병원 목록 : 줄(Chr(13))마다 "OID <TAB> 기관명"....
+        '거점병원 목록 : 줄(vbCr)마다 "OID <TAB> 기관명"....
         Dim hubs() As SupportCommonService.MedicalInstitutionModel = supportService().GetStrongPointList().Where(Function(h) Trim(strongPointOID) = "" OrElse h.Oid = Trim(strongPointOID)).ToArray()
-        pointList = String.Join(Chr(13), hubs.Select(Function(h) h.Oid & vbTab & h.OrganizationName))
+        pointList = String.Join(vbCr, hubs.Select(Function(h) h.Oid & vbTab & h.OrganizationName))
         Return hubs.Length > 0
     End Function
 
