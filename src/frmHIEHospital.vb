@@ -94,9 +94,9 @@ Public Class frmHIEHospital
         Dim sList As String = ""
 
         Dim arrList() As String
-        Dim arrFormLis() As String
-        Dim strRentOID As String
-        Dim strRentName As String
+        Dim arrFields() As String
+        Dim strPointOID As String
+        Dim strPointName As String
 
         Dim i, k As Integer
         Dim cnt As Integer
@@ -110,22 +110,22 @@ Public Class frmHIEHospital
                 arrList = Split(sList, vbCr)
 
                 For i = 0 To UBound(arrList)
-                    arrFormLis = Split(arrList(i), vbTab)
+                    arrFields = Split(arrList(i), vbTab)
 
                     ' Lines with fewer than two tab-separated fields are skipped, such as an empty
                     ' piece after a trailing carriage return.
-                    If UBound(arrFormLis) >= 1 Then
+                    If UBound(arrFields) >= 1 Then
 
-                        strRentOID = arrFormLis(0)
-                        strRentName = arrFormLis(1)
+                        strPointOID = arrFields(0)
+                        strPointName = arrFields(1)
 
                         '병원설정값
-                        If Trim(strRentOID) = Trim(WSREC.Setup25) Then cnt = i + 1
+                        If Trim(strPointOID) = Trim(WSREC.Setup25) Then cnt = i + 1
                         ' cnt and k hold i + 1 so that zero means no match. The configured hub
                         ' wins over this fixed entry.
-                        If Trim(strRentOID) = "1.2.410.100110.10.99999999" Then k = i + 1
+                        If Trim(strPointOID) = "1.2.410.100110.10.99999999" Then k = i + 1
 
-                        cmbStrongPoint.Items.Add(HLeft(strRentName, 60, False) & " " & strRentOID)
+                        cmbStrongPoint.Items.Add(HLeft(strPointName, 60, False) & " " & strPointOID)
                     End If
                 Next
 
@@ -138,11 +138,11 @@ Public Class frmHIEHospital
 
                         ' Neither OID was in the list, so the fixed entry is appended and shown as
                         ' the current text.
-                        strRentOID = "1.2.410.100110.10.99999999"
-                        strRentName = "(공공) 공공"
+                        strPointOID = "1.2.410.100110.10.99999999"
+                        strPointName = "(공공) 공공"
 
-                        .Items.Add(HLeft(strRentName, 60, False) & " " & strRentOID)
-                        .Text = strRentName & " " & strRentOID
+                        .Items.Add(HLeft(strPointName, 60, False) & " " & strPointOID)
+                        .Text = strPointName & " " & strPointOID
 
 
                     End If
