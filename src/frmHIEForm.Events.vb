@@ -277,9 +277,6 @@ Partial Public Class frmHIEForm
 
         i = 0
         For Each dr In Db.Rows
-            ' The number of items is capped at the number of returned rows.
-            If i > UBound(list) Then Exit For
-
             list(i) = Trim(dr("doctor_kwamok") & "") & Trim(dr("doctor_skwamok") & "") & " " & Trim(dr("br_myung") & "")
             i += 1
         Next
