@@ -448,7 +448,7 @@ Partial Public Class frmHIEForm
         ' An empty sheet adds no organizations and needs no reason.
         If sprHospital.Sheets(0).RowCount < 1 Then Return True
 
-        ' This keeps the array allocated so UBound below works even when no row has a code.
+        ' This keeps the array allocated even when no row has a code.
         ReDim Preserve hospitalInfo(0)
 
         With sprHospital.Sheets(0)
@@ -473,7 +473,7 @@ Partial Public Class frmHIEForm
         End If
 
         ' From here on, cnt holds the upper bound, not the count.
-        cnt = UBound(hospitalInfo)
+        cnt = cnt - 1
 
         With cdaO(0)
 

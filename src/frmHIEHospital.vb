@@ -142,7 +142,7 @@ Public Class frmHIEHospital
                         strPointName = "(공공) 공공"
 
                         .Items.Add(HLeft(strPointName, 60, False) & " " & strPointOID)
-                        .Text = strPointName & " " & strPointOID
+                        .Text = HLeft(strPointName, 60, False) & " " & strPointOID
 
 
                     End If

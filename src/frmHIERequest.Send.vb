@@ -380,7 +380,7 @@ Partial Public Class frmHIERequest
         hieListSetting(hList, seqNo)
         hList.documentType = tmpType
 
-        cResult = addDocument(cdaO, mpiID, documentType, prevRequestID, attachFile, fPath, bFlag, nText, oText)
+        cResult = addDocument(cdaO, mpiID, tmpType, prevRequestID, attachFile, fPath, bFlag, nText, oText)
 
         ' The history row and the PACS settings are written only after addDocument succeeds.
         If cResult = True Then

@@ -150,6 +150,20 @@ Public Class ConsentTests
         Assert.Equal(picked, w.WithdrawalOrganizations.Select(Function(o) o.OID))
         Assert.Equal("기관 사유", w.WithdrawalOrganizationReason)
         Assert.Equal({"0400", "0100"}, w.WithdrawalDepartmentCodes)
+        ' A hospital row whose OID the user cleared names no institution.
+        Consent(m, True, Sub(f)
+                             f.cmbSign.SelectedItem = "서면동의"
+                             f.cmbPolicyType.SelectedIndex = 1
+                             OnShown(Function(h) TypeOf h Is frmHIEHospital, Sub() f.btnHPsearch.PerformClick(),
+                                     Sub(h)
+                                         CType(h, frmHIEHospital).sprHospital.Sheets(0).Cells(0, 0).Value = True
+                                         CType(h, frmHIEHospital).cmdSend.PerformClick()
+                                     End Sub)
+                             f.sprHospital.Sheets(0).Cells(0, 1).Value = ""
+                             f.txtReasonForInstitution.Text = "기관 사유"
+                             f.cmdButton.PerformClick()
+                         End Sub)
+        Assert.Empty(Stored().Last().Withdrawal.WithdrawalOrganizations)
         Dim mpi As String = ""
         Assert.True(modHIEClient.getMPIId("00000001", mpi))
         ' A whole withdrawal (policy 2) needs its reason and ends the consent.

@@ -179,6 +179,19 @@ Public Class RequestTests
         Assert.True(picked)
         Assert.Equal({"1.2.410.100110.10.21111111", "1.2.410.100110.10.22222222"}, oids.Split(CChar(vbTab)))
         Assert.Equal("샘플대학교병원" & vbTab & "샘플종합병원", names)
+        ' With no hub set and the fixed hub not in the list, the window opens on the fixed hub and searches within it.
+        Dim hub As String = WSREC.Setup25
+        WSREC.Setup25 = ""
+        Try
+            OnDialog(Of frmHIEHospital)(Sub() form.hospitalShow(oids, names, True),
+                Sub(h)
+                    h.cmbHospitalClass.SelectedIndex = 2
+                    h.cmdSeek.PerformClick()
+                    Assert.Equal(0, h.sprHospital.Sheets(0).RowCount)
+                End Sub)
+        Finally
+            WSREC.Setup25 = hub
+        End Try
     End Sub
 
     <Fact>
