@@ -448,9 +448,6 @@ Partial Public Class frmHIEForm
         ' An empty sheet adds no organizations and needs no reason.
         If sprHospital.Sheets(0).RowCount < 1 Then Return True
 
-        ' This keeps the array allocated even when no row has a code.
-        ReDim Preserve hospitalInfo(0)
-
         With sprHospital.Sheets(0)
             For i As Integer = 0 To .RowCount - 1
                 HospitalName = .Cells(i, 0).Value

@@ -136,13 +136,12 @@ Public Class frmHIEHospital
                         .SelectedIndex = k
                     Else
 
-                        ' Neither OID was in the list, so the fixed entry is appended and shown as
-                        ' the current text.
+                        ' Neither OID was in the list, so the fixed entry is appended and selected.
                         strPointOID = "1.2.410.100110.10.99999999"
                         strPointName = "(공공) 공공"
 
                         .Items.Add(HLeft(strPointName, 60, False) & " " & strPointOID)
-                        .Text = HLeft(strPointName, 60, False) & " " & strPointOID
+                        .SelectedIndex = .Items.Count - 1
 
 
                     End If
